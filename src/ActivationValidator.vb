@@ -28,7 +28,7 @@ Partial Module ActivationValidator
         Debug.Print("CDKey=[" & asCode & "]")
 #End If
         Dim lCodeValue As Integer
-        Select Case AppSettings.zh
+        Select Case AppSettings.SelectType
             Case 0, 1, 2, 4 ' AutoCAD, MDT, ADT, ACAD (3.1)
                 cdbfr = 756489.0#
                 ' Val reads only the leading digits, so "12AB3456" gives 12. Eight digits always
@@ -142,7 +142,7 @@ Partial Module ActivationValidator
         '
         If awi = awk.Value & awl.Value & awm.Value & awn.Value Then
             awj = False ' must BE false
-            AppHost.bey().bfr().pj().Text = "Functions Enabled. Key = " & awk.Value & _
+            My.Forms.MainForm.lblActivation.Text = "Functions Enabled. Key = " & awk.Value & _
                                      "-" & awl.Value & _
                                      "-" & awm.Value & _
                                      "-" & awn.Value
@@ -153,8 +153,8 @@ Partial Module ActivationValidator
             awm.Value = String.Empty
             awn.Value = String.Empty
             awj = True
-            AppHost.bey().bfu().Show()
-            AppHost.bey().bfu().Activate()
+            My.Forms.ControlCalbeRix.Show()
+            My.Forms.ControlCalbeRix.Activate()
         End If
     End Sub
 

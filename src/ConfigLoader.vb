@@ -19,9 +19,9 @@ Module ConfigLoader
         Dim label As String
 
         Dim message As String = ":: reading filters"
-        Announcer.aip(message)
+        Announcer.Report(message)
         message = ":: " + filePath
-        Announcer.aip(message)
+        Announcer.Report(message)
 
         ' Any error, including a missing file or fewer than 256 rows, jumps to the reset below.
         On Error GoTo 1
@@ -36,24 +36,24 @@ Module ConfigLoader
         index = 1
         Do
             Input(2, rowNumber)
-            Input(2, AppSettings.ady(index))
+            Input(2, AppSettings.Patch(index))
             Input(2, label)
 
 
             ' check values are valid
-            If AppSettings.ady(index) <= 0 Then AppSettings.ady(index) = 1
+            If AppSettings.Patch(index) <= 0 Then AppSettings.Patch(index) = 1
             ' Clamped to 1 to 256, the channel range.
-            If AppSettings.ady(index) > 256 Then AppSettings.ady(index) = 256
+            If AppSettings.Patch(index) > 256 Then AppSettings.Patch(index) = 256
 
             ' look for non-unity values
 
-            If AppSettings.ady(index) <> index Then
+            If AppSettings.Patch(index) <> index Then
 
-                message = ";" + Announcer.aip(AppSettings.ady(index), 0) + ";" + Announcer.aip(index, 0) + ";" + label
-                Announcer.aip(message)
+                message = ";" + Announcer.FormatValue(AppSettings.Patch(index), 0) + ";" + Announcer.FormatValue(index, 0) + ";" + label
+                Announcer.Report(message)
 
                 ' aea is only raised here, never lowered.
-                If AppSettings.ady(index) > AppSettings.aea Then AppSettings.aea = AppSettings.ady(index)
+                If AppSettings.Patch(index) > AppSettings.aea Then AppSettings.aea = AppSettings.Patch(index)
 
             End If
 
@@ -67,12 +67,12 @@ Module ConfigLoader
 1:      On Error Resume Next
         FileClose(2)
         message = ":: valid filter file not found"
-        Announcer.aip(message)
+        Announcer.Report(message)
 
         ' Rows already read are overwritten too, and every channel then follows channel 1, not
         ' itself.
         For index = 1 To 256
-            AppSettings.ady(index) = 1
+            AppSettings.Patch(index) = 1
         Next index
 
     End Sub
@@ -82,9 +82,9 @@ Module ConfigLoader
         Dim rowNumber As Integer, index As Integer, label As String, kind As String
 
         Dim message As String = ":: reading OD & fixed filters"
-        Announcer.aip(message)
+        Announcer.Report(message)
         message = ":: " + filePath
-        Announcer.aip(message)
+        Announcer.Report(message)
 
         On Error GoTo 1
 
@@ -103,28 +103,28 @@ Module ConfigLoader
 
             Input(11, rowNumber)
             Input(11, kind)
-            Input(11, AppSettings.adz(index).amn)
+            Input(11, AppSettings.ChannelOverrides(index).Value)
             Input(11, label)
 
             ' check values are valid
-            If AppSettings.adz(index).amn < 0 Then AppSettings.adz(index).amn = 0
+            If AppSettings.ChannelOverrides(index).Value < 0 Then AppSettings.ChannelOverrides(index).Value = 0
             ' Clamped to 0 to 255 because each value becomes one frame byte.
-            If AppSettings.adz(index).amn > 255 Then AppSettings.adz(index).amn = 255
+            If AppSettings.ChannelOverrides(index).Value > 255 Then AppSettings.ChannelOverrides(index).Value = 255
 
             ' The kind match ignores case; any other kind clears the fixed flag.
             If LCase(kind) = "odsd" Then
 
 
-                AppSettings.adz(index).amm = True
+                AppSettings.ChannelOverrides(index).Enabled = True
 
-                message = ";" + Announcer.aip(index, 0) + ";" + Announcer.aip(AppSettings.adz(index).amn, 0) + ";" + label
-                Announcer.aip(message)
+                message = ";" + Announcer.FormatValue(index, 0) + ";" + Announcer.FormatValue(AppSettings.ChannelOverrides(index).Value, 0) + ";" + label
+                Announcer.Report(message)
 
                 If index > AppSettings.aea Then AppSettings.aea = index
 
             Else
 
-                AppSettings.adz(index).amm = False
+                AppSettings.ChannelOverrides(index).Enabled = False
 
             End If
 
@@ -138,10 +138,10 @@ Module ConfigLoader
 1:      On Error Resume Next
         FileClose(11)
         message = ":: valid OD & fixed filter file not found"
-        Announcer.aip(message)
+        Announcer.Report(message)
         ' Only the flags are cleared; values already read into amn stay.
         For index = 1 To 256
-            AppSettings.adz(index).amm = False
+            AppSettings.ChannelOverrides(index).Enabled = False
         Next index
 
     End Sub

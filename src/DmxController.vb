@@ -9,6 +9,10 @@ Module DmxController
     Public DeviceCount As Integer
     Public ChannelLevels(6) As Integer
 
+    Sub New()
+        Buffers.Initialize()
+    End Sub
+
 
     Public Sub ScanDevices()
         Dim i As Integer
@@ -27,7 +31,7 @@ Module DmxController
             Next i
 
             ' With FT_LIST_NUMBER_ONLY only the number of devices is written into DeviceCount.
-            FtdiBridge.LastStatus = FtdiBridge.FT_ListDevices(DeviceCount, vbNullString, &H80000000)
+            FtdiBridge.LastStatus = FtdiBridge.FT_ListDevices(DeviceCount, "", &H80000000)
             If (FtdiBridge.LastStatus <> 0) Then
                 TextMessage = StringTable.GetString(-178042113) & Str(FtdiBridge.LastStatus)
                 Call Announcer.Report(TextMessage)
@@ -167,7 +171,7 @@ Module DmxController
             frame = String.Empty
             ' Types 1 and 2 send a string-table prefix followed by Chr(231). Types 0 and 4, and
             ' any other type, send an empty frame.
-            Select Case AppSettings.InterfaceType
+            Select Case AppSettings.SelectType
                 Case 0, 4
                     frame = String.Empty
                 Case 1
@@ -247,7 +251,7 @@ Module DmxController
 
             ' For types 0 and 4 the decoded digits are replaced by a fixed string. Types 1 and 2
             ' keep them.
-            Select Case AppSettings.InterfaceType
+            Select Case AppSettings.SelectType
                 Case 0, 4
                     serial = StringTable.GetString(-178030741)
                 Case 1
@@ -271,14 +275,14 @@ Module DmxController
             Dim slot As Integer
             Dim TextMessage As String
 
-            If AppSettings.ResetOnExit Then
+            If AppSettings.PWOFFonExit Then
                 TextMessage = StringTable.GetString(-178030793)
                 Call Announcer.Report(TextMessage)
 
                 ' Types 0 and 1 clear the slot tables and probe only when the configuration is
                 ' loaded. Types 2 and 4 zero the DMX levels. Any other type resets nothing but is
                 ' still closed.
-                Select Case AppSettings.InterfaceType
+                Select Case AppSettings.SelectType
                     Case 0, 1
                         For slot = 0 To 9
                             Buffers.MinValues(slot) = 0
@@ -335,6 +339,22 @@ Module DmxController
         <VBFixedArray(9)> Dim Groups() As Integer
         <VBFixedArray(9)> Dim Names() As String
         <VBFixedArray(9)> Dim Descriptions() As String
+
+        Public Sub Initialize()
+            ReDim Status(9)
+            ReDim Connected(9)
+            ReDim Labels(9)
+            ReDim Slots(9)
+            ReDim Offsets(9)
+            ReDim MinValues(9)
+            ReDim MaxValues(9)
+            ReDim DefaultValues(9)
+            ReDim Steps(9)
+            ReDim Weights(9)
+            ReDim Groups(9)
+            ReDim Names(9)
+            ReDim Descriptions(9)
+        End Sub
     End Structure
 
 End Module

@@ -133,7 +133,7 @@ mwD4Ainiterr:
         Dim Text As String
 
         If FtdiBridge.IsActive Then
-            If AppSettings.ResetOnExit Then
+            If AppSettings.PWOFFonExit Then
                 Text = StringTable.GetString(-178061004)
                 Call Announcer.Report(Text)
                 For channelIndex = 1 To AppSettings.ChannelCount
@@ -164,7 +164,7 @@ mwD4Ainiterr:
         Dim Text As String
 
         ' While paused or inactive, neither the hardware nor the monitor text is updated.
-        If AppFlags.OutputPaused Then
+        If AppSettings.IsPaused Then
             Exit Sub
         End If
         If Not FtdiBridge.IsActive Then
@@ -189,7 +189,7 @@ mwD4Ainiterr:
         Next
 
         ' Type 4 skips the driver output, but the monitor text is still built.
-        If AppSettings.InterfaceType <> 4 Then
+        If AppSettings.SelectType <> 4 Then
             For channelIndex = 1 To AppSettings.ChannelCount
                 ' CByte throws for a level outside 0 to 255.
                 success = Dmx4allSetDmxCh(CShort(channelIndex), CByte(AppSettings.DmxValues(channelIndex)))

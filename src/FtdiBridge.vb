@@ -43,11 +43,11 @@ Module FtdiBridge
 #End Region
 
     ''' <summary>
-    ''' Dispatches one cycle by AppSettings.zh. Going by the notes in CloseChannels, 1 is multiple
+    ''' Dispatches one cycle by AppSettings.SelectType. Going by the notes in CloseChannels, 1 is multiple
     ''' dye, 2 fastep, 3 usb, 4 no hardware and 0 cosmics.
     ''' </summary>
     Sub RunCycle()
-        If AppFlags.gf = True Then Exit Sub
+        If AppSettings.IsPaused = True Then Exit Sub
         If IsActive = False Then Exit Sub
         ' The static flag drops a cycle that arrives while the previous one is still running,
         ' instead of queuing it.
@@ -55,7 +55,7 @@ Module FtdiBridge
         If busy = True Then Exit Sub
         busy = True
         CycleCount = CycleCount + 1
-        Select Case AppSettings.zh
+        Select Case AppSettings.SelectType
             Case 1
                 ConfigStore.er()
                 ProbeChannels()
@@ -91,22 +91,22 @@ Module FtdiBridge
             Dim written As Integer = 0
             Dim index As Integer = 0
             Do
-                If DmxController.Buffers.akd(index) <> DmxController.Buffers.ake(index) Then
-                    If DmxController.Buffers.ajt(index) = True Then
+                If DmxController.Buffers.Names(index) <> DmxController.Buffers.Descriptions(index) Then
+                    If DmxController.Buffers.Connected(index) = True Then
                         ' Up to three attempts; only the status is checked, never the byte count
                         ' returned in written.
-                        LastStatus = FT_Write(DmxController.Buffers.ajs(index), DmxController.Buffers.akd(index), Len(DmxController.Buffers.akd(index)), written)
+                        LastStatus = FT_Write(DmxController.Buffers.Status(index), DmxController.Buffers.Names(index), Len(DmxController.Buffers.Names(index)), written)
                         If LastStatus <> 0 Then
-                            LastStatus = FT_Write(DmxController.Buffers.ajs(index), DmxController.Buffers.akd(index), Len(DmxController.Buffers.akd(index)), written)
+                            LastStatus = FT_Write(DmxController.Buffers.Status(index), DmxController.Buffers.Names(index), Len(DmxController.Buffers.Names(index)), written)
                             If LastStatus <> 0 Then
-                                LastStatus = FT_Write(DmxController.Buffers.ajs(index), DmxController.Buffers.akd(index), Len(DmxController.Buffers.akd(index)), written)
+                                LastStatus = FT_Write(DmxController.Buffers.Status(index), DmxController.Buffers.Names(index), Len(DmxController.Buffers.Names(index)), written)
                                 If LastStatus <> 0 Then
                                     ' After the third failure the whole set is closed and
                                     ' rescanned. CloseChannels clears IsActive, so no cycle runs
                                     ' until it is set again.
-                                    Dim message As String = ";" + Announcer.aip(index, 0) + ";controller " + DmxController.Buffers.ajt(index).ToString + ";error " + Str(LastStatus)
-                                    Announcer.aip(message)
-                                    AppHost.bey.bfz.Show()
+                                    Dim message As String = ";" + Announcer.FormatValue(index, 0) + ";controller " + DmxController.Buffers.Connected(index).ToString + ";error " + Str(LastStatus)
+                                    Announcer.Report(message)
+                                    My.Forms.NoDeviceForm.Show()
                                     CloseChannels()
                                     DmxController.ScanDevices()
                                     ' Leaving here skips the ake update below, so this slot still
@@ -120,7 +120,7 @@ Module FtdiBridge
 
                 ' Recorded even for slots with ajt False, so a frame skipped there is not sent
                 ' later unless akd changes again.
-                DmxController.Buffers.ake(index) = DmxController.Buffers.akd(index)
+                DmxController.Buffers.Descriptions(index) = DmxController.Buffers.Names(index)
                 index = index + 1
 
             Loop Until index > 9
@@ -128,7 +128,7 @@ Module FtdiBridge
 
         Catch ex As Exception
             Dim message As String = "#ad-f-" + ex.Message.ToString
-            Announcer.aip(message)
+            Announcer.Report(message)
         End Try
     End Sub
 
@@ -157,7 +157,7 @@ Module FtdiBridge
                 hexText = hexText + " " + hexByte
             Loop
             Dim message As String = "tx " + hexText
-            Announcer.aip(message)
+            Announcer.Report(message)
             firstFrame = False
         End If
         ' Same three-attempt rule as ProbeChannels, but this failure path does not show the status
@@ -171,7 +171,7 @@ Module FtdiBridge
                 If LastStatus = 0 Then
                 Else
                     Dim errorText As String = "#ad-f-" + DmxController.ReadValue.ToString + ";error " + Str(LastStatus)
-                    Announcer.aip(errorText)
+                    Announcer.Report(errorText)
                     CloseChannels()
                     DmxController.ScanDevices()
                 End If
@@ -186,13 +186,13 @@ Module FtdiBridge
     ''' </summary>
     Sub WriteFrame(ByRef frame As String, ByRef handle As Integer)
         Try
-            If AppFlags.gf = True Then Exit Sub
+            If AppSettings.IsPaused = True Then Exit Sub
             If IsActive = False Then Exit Sub
             Static busy As Boolean
             If busy = True Then Exit Sub
             busy = True
             Dim written As Integer = 0
-            Select Case AppSettings.zh
+            Select Case AppSettings.SelectType
                 Case 1, 2
                     LastStatus = FT_Write(handle, frame, Len(frame), written)
                     If LastStatus = 0 Then
@@ -206,14 +206,14 @@ Module FtdiBridge
                                 ' After three failed writes only this handle is closed; IsActive
                                 ' stays True and no rescan happens.
                                 Dim message As String = "#ad-f-" + CStr(handle) + ";error " + Str(LastStatus)
-                                Announcer.aip(message)
+                                Announcer.Report(message)
                                 LastStatus = FT_Close(handle)
                                 If LastStatus = 0 Then
                                     message = "#ad-f-reset " + handle.ToString + ";no error"
-                                    Announcer.aip(message)
+                                    Announcer.Report(message)
                                 Else
                                     message = "#ad-f-reset " + handle.ToString + ";error " + Str(LastStatus)
-                                    Announcer.aip(message)
+                                    Announcer.Report(message)
                                 End If
                             End If
                         End If
@@ -241,22 +241,22 @@ Module FtdiBridge
     ''' </summary>
     Sub CloseChannels()
         If IsActive = False Then Exit Sub
-        Select Case AppSettings.zh
+        Select Case AppSettings.SelectType
 
             Case 1
                 ' multiple dye reset
                 Dim index As Integer
                 For index = 0 To 9
-                    If DmxController.Buffers.ajt(index) = True Then
+                    If DmxController.Buffers.Connected(index) = True Then
                         ' Only slots flagged in ajt are closed; the handles in ajs keep their
                         ' values.
-                        LastStatus = FT_Close(DmxController.Buffers.ajs(index))
+                        LastStatus = FT_Close(DmxController.Buffers.Status(index))
                         If LastStatus = 0 Then
-                            Dim message As String = ";controller " + DmxController.Buffers.aju(index) + ";no error"
-                            Announcer.aip(message)
+                            Dim message As String = ";controller " + DmxController.Buffers.Labels(index) + ";no error"
+                            Announcer.Report(message)
                         Else
-                            Dim message As String = ";controller " + DmxController.Buffers.aju(index) + ";error " + Str(LastStatus)
-                            Announcer.aip(message)
+                            Dim message As String = ";controller " + DmxController.Buffers.Labels(index) + ";error " + Str(LastStatus)
+                            Announcer.Report(message)
                         End If
 
                     End If
@@ -267,10 +267,10 @@ Module FtdiBridge
                 LastStatus = FT_Close(DmxController.ReadValue)
                 If LastStatus = 0 Then
                     Dim message As String = ";device number zero;no error"
-                    Announcer.aip(message)
+                    Announcer.Report(message)
                 Else
                     Dim message As String = ";device number zero;error " + Str(LastStatus)
-                    Announcer.aip(message)
+                    Announcer.Report(message)
                 End If
                 ' Cleared whether or not the close succeeded.
                 DmxController.ReadValue = 0
@@ -284,7 +284,7 @@ Module FtdiBridge
 
             Case 0
                 ' cosmics
-                ColorDisplay.ea()
+                ColorDisplay.ResetDisplay()
 
         End Select
         IsActive = False
@@ -303,40 +303,40 @@ Module FtdiBridge
             BuildConfigString = String.Empty
             ' These four slots are filled first, so channels that follow them pick up this cycle's
             ' values.
-            AppSettings.adx(AppSettings.aee) = AppSettings.acb
-            AppSettings.adx(AppSettings.aef) = AppSettings.ace
-            AppSettings.adx(AppSettings.aeg) = AppSettings.ach
-            AppSettings.adx(AppSettings.aeh) = AppSettings.ack
+            AppSettings.DmxValues(AppSettings.FixedChannel1) = AppSettings.FixedValue1
+            AppSettings.DmxValues(AppSettings.FixedChannel2) = AppSettings.FixedValue2
+            AppSettings.DmxValues(AppSettings.FixedChannel3) = AppSettings.FixedValue3
+            AppSettings.DmxValues(AppSettings.FixedChannel4) = AppSettings.FixedValue4
             Dim index As Integer
-            For index = 1 To AppSettings.aeb
+            For index = 1 To AppSettings.ChannelCount
                 ' Fixed-density channels, flagged by LoadBlockConfig, take their value clamped to
                 ' 0 to 255; the others copy the channel named in ady.
-                If AppSettings.adz(index).amm = True Then
-                    AppSettings.adx(index) = AppSettings.adz(index).amn
+                If AppSettings.ChannelOverrides(index).Enabled = True Then
+                    AppSettings.DmxValues(index) = AppSettings.ChannelOverrides(index).Value
                 Else
                     ' Channels run in ascending order, so a follower pointing at a higher channel
                     ' reads that channel's value from before this pass. A channel that follows
                     ' itself keeps its value.
-                    AppSettings.adx(index) = AppSettings.adx(AppSettings.ady(index))
+                    AppSettings.DmxValues(index) = AppSettings.DmxValues(AppSettings.Patch(index))
                 End If
             Next
 
-            BuildConfigString = ";" + Chr(AppSettings.aeb + 1) + vbCr
+            BuildConfigString = ";" + Chr(AppSettings.ChannelCount + 1) + vbCr
             BuildConfigString = BuildConfigString + vbCr
-            For index = 1 To AppSettings.aeb
-                BuildConfigString = BuildConfigString + Chr(AppSettings.adx(index))
+            For index = 1 To AppSettings.ChannelCount
+                BuildConfigString = BuildConfigString + Chr(AppSettings.DmxValues(index))
             Next
             BuildConfigString = BuildConfigString + Chr(231)
             Dim display As String = String.Empty
             ' One value per line, with an extra line break after every third channel.
-            For index = 1 To AppSettings.aeb
-                display = display + Announcer.aip(AppSettings.adx(index), 0) + vbCr
+            For index = 1 To AppSettings.ChannelCount
+                display = display + Announcer.FormatValue(AppSettings.DmxValues(index), 0) + vbCr
                 If index Mod 3 = 0 Then display = display + vbCrLf
             Next
-            AppHost.bey.bfv.__n7454edee220664287c4b918d.Text = display
+            My.Forms.MonitorForm.txt_Channels.Text = display
         Catch ex As Exception
             Dim message As String = "#ad-f-lm-" + ex.Message.ToString
-            Announcer.aip(message)
+            Announcer.Report(message)
             ' On any failure the frame is an empty string, and callers send that as is.
             BuildConfigString = String.Empty
         End Try

@@ -19,7 +19,7 @@ Friend Class HardwareConfigForm
         ' because only X and Y are specified. HardwareConfigButton.Top is multiplied by 15 to
         ' treat its pixel offset as twips. For example, Left=100, Width=400, Top=50 and button
         ' Top=120 give X=500 and, at 15 twips per pixel, Y=50+120=170.
-        Me.SetBounds(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(My.Forms.MainForm.Left) + VB6.PixelsToTwipsX(My.Forms.MainForm.Width)), VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(My.Forms.MainForm.Top) + My.Forms.MainForm.HardwareConfigButton.Top * 15), 0, 0, Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Y)
+        Me.SetBounds(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(My.Forms.MainForm.Left) + VB6.PixelsToTwipsX(My.Forms.MainForm.Width)), VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(My.Forms.MainForm.Top) + My.Forms.MainForm.lblHwConfig.Top * 15), 0, 0, Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Y)
 
         If Not FtdiBridge.IsActive Then Exit Sub
         ' &HFFFF is the highlight ClearLabel carries whenever MyPalette is not 0. With no active
@@ -134,14 +134,14 @@ Friend Class HardwareConfigForm
         Try
             ' Set Default reuses the open dialog under a save title; it only picks which existing
             ' file becomes the default.
-            My.Forms.MainForm.OpenHWConfigDialog.Title = "Save Default Hardware Configuration"
-            My.Forms.MainForm.OpenHWConfigDialog.InitialDirectory = AppSettings.LastPath
-            My.Forms.MainForm.OpenHWConfigDialog.DefaultExt = "hwx"
-            My.Forms.MainForm.OpenHWConfigDialog.Filter = "(*.hwx)|*.hwx"
-            My.Forms.MainForm.OpenHWConfigDialog.FileName = String.Empty
+            My.Forms.MainForm._openFileDialog.Title = "Save Default Hardware Configuration"
+            My.Forms.MainForm._openFileDialog.InitialDirectory = AppSettings.LastPath
+            My.Forms.MainForm._openFileDialog.DefaultExt = "hwx"
+            My.Forms.MainForm._openFileDialog.Filter = "(*.hwx)|*.hwx"
+            My.Forms.MainForm._openFileDialog.FileName = String.Empty
             ' Only Cancel aborts; any other result goes on to the extension check.
-            If My.Forms.MainForm.OpenHWConfigDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
-            Dim tmpHWConfigFile As String = My.Forms.MainForm.OpenHWConfigDialog.FileName
+            If My.Forms.MainForm._openFileDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            Dim tmpHWConfigFile As String = My.Forms.MainForm._openFileDialog.FileName
             ' Only the last three characters are compared, lowercased, so "HWX" is accepted too.
             If (LCase(Microsoft.VisualBasic.Right(tmpHWConfigFile, 3))) = "hwx" Then
                 ' Records the path as the default configuration in the settings store; no
@@ -152,53 +152,53 @@ Friend Class HardwareConfigForm
                 If Len(tmpHWConfigFile) > 35 Then tmpHWConfigFile = "..." & Microsoft.VisualBasic.Right(tmpHWConfigFile, 35)
                 DefaultConfigFileLabel.Text = tmpHWConfigFile
             Else
-                Dim OldCap As String = "The file """ & My.Forms.MainForm.OpenHWConfigDialog.FileName & """ is not a Hardware Configuration file."
-                Announcer.LogInfo(OldCap)
+                Dim OldCap As String = "The file """ & My.Forms.MainForm._openFileDialog.FileName & """ is not a Hardware Configuration file."
+                Announcer.Report(OldCap)
                 MsgBox("You cannot save this file, please select a Hardware Configuration file ""*.hwx""")
             End If
         Catch myException As System.Exception
-            Dim OldCap As String = "MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm.OpenHWConfigDialog.FileName & vbNewLine & myException.Message.ToString
-            Announcer.LogInfo(OldCap)
+            Dim OldCap As String = "MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm._openFileDialog.FileName & vbNewLine & myException.Message.ToString
+            Announcer.Report(OldCap)
         End Try
     End Sub
 
     Private Sub SaveConfigLabel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaveConfigLabel.Click
         Try
-            My.Forms.MainForm.SaveHWConfigDialog.Title = "Save Default Hardware Configuration"
-            My.Forms.MainForm.SaveHWConfigDialog.InitialDirectory = AppSettings.LastPath
-            My.Forms.MainForm.SaveHWConfigDialog.DefaultExt = "hwx"
-            My.Forms.MainForm.SaveHWConfigDialog.Filter = "(*.hwx)|*.hwx"
-            My.Forms.MainForm.SaveHWConfigDialog.FileName = String.Empty
+            My.Forms.MainForm._saveFileDialog.Title = "Save Default Hardware Configuration"
+            My.Forms.MainForm._saveFileDialog.InitialDirectory = AppSettings.LastPath
+            My.Forms.MainForm._saveFileDialog.DefaultExt = "hwx"
+            My.Forms.MainForm._saveFileDialog.Filter = "(*.hwx)|*.hwx"
+            My.Forms.MainForm._saveFileDialog.FileName = String.Empty
             ' Cancel leaves the current configuration unsaved and logs nothing.
-            If My.Forms.MainForm.SaveHWConfigDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
-            If (LCase(Microsoft.VisualBasic.Right(My.Forms.MainForm.SaveHWConfigDialog.FileName, 3))) = "hwx" Then
+            If My.Forms.MainForm._saveFileDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            If (LCase(Microsoft.VisualBasic.Right(My.Forms.MainForm._saveFileDialog.FileName, 3))) = "hwx" Then
                 ' Writes the whole current hardware configuration to the chosen file.
-                ConfigStore.SaveHWConfig(My.Forms.MainForm.SaveHWConfigDialog.FileName)
+                ConfigStore.SaveHWConfig(My.Forms.MainForm._saveFileDialog.FileName)
             Else
-                Dim OldCap As String = "The file """ & My.Forms.MainForm.SaveHWConfigDialog.FileName & """ is not a Hardware Configuration file."
-                Announcer.LogInfo(OldCap)
+                Dim OldCap As String = "The file """ & My.Forms.MainForm._saveFileDialog.FileName & """ is not a Hardware Configuration file."
+                Announcer.Report(OldCap)
                 MsgBox("You cannot save this file, please select a Hardware Configuration file ""*.hwx""")
             End If
         Catch myException As System.Exception
-            Dim OldCap As String = "MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm.SaveHWConfigDialog.FileName & vbNewLine & myException.Message.ToString
-            Announcer.LogInfo(OldCap)
+            Dim OldCap As String = "MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm._saveFileDialog.FileName & vbNewLine & myException.Message.ToString
+            Announcer.Report(OldCap)
         End Try
     End Sub
 
     Private Sub LoadConfigLabel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LoadConfigLabel.Click
         Try
-            My.Forms.MainForm.OpenHWConfigDialog.Title = "Load Default Hardware Configuration"
-            My.Forms.MainForm.OpenHWConfigDialog.InitialDirectory = AppSettings.LastPath
-            My.Forms.MainForm.OpenHWConfigDialog.DefaultExt = "hwx"
-            My.Forms.MainForm.OpenHWConfigDialog.Filter = "(*.hwx)|*.hwx"
-            My.Forms.MainForm.OpenHWConfigDialog.FileName = String.Empty
-            If My.Forms.MainForm.OpenHWConfigDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
-            If (LCase(Microsoft.VisualBasic.Right(My.Forms.MainForm.OpenHWConfigDialog.FileName, 3))) = "hwx" Then
+            My.Forms.MainForm._openFileDialog.Title = "Load Default Hardware Configuration"
+            My.Forms.MainForm._openFileDialog.InitialDirectory = AppSettings.LastPath
+            My.Forms.MainForm._openFileDialog.DefaultExt = "hwx"
+            My.Forms.MainForm._openFileDialog.Filter = "(*.hwx)|*.hwx"
+            My.Forms.MainForm._openFileDialog.FileName = String.Empty
+            If My.Forms.MainForm._openFileDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            If (LCase(Microsoft.VisualBasic.Right(My.Forms.MainForm._openFileDialog.FileName, 3))) = "hwx" Then
                 ' Replaces the current hardware configuration with the file's contents.
-                ConfigStore.ResetHWConfig(My.Forms.MainForm.OpenHWConfigDialog.FileName)
+                ConfigStore.ResetHWConfig(My.Forms.MainForm._openFileDialog.FileName)
             Else
-                Dim OldCap As String = "The file """ & My.Forms.MainForm.OpenHWConfigDialog.FileName & """ is not a Hardware Configuration file."
-                Announcer.LogInfo(OldCap)
+                Dim OldCap As String = "The file """ & My.Forms.MainForm._openFileDialog.FileName & """ is not a Hardware Configuration file."
+                Announcer.Report(OldCap)
                 MsgBox("You cannot save this file, please select a Hardware Configuration file ""*.hwx""")
             End If
             ' These run after both branches, so a rejected file name still refreshes the text and
@@ -206,8 +206,8 @@ Friend Class HardwareConfigForm
             ConfigStore.FixMyPortsPortsPortsText()
             ConfigStore.UpdateHardwareConfigurations()
         Catch myException As System.Exception
-            Dim OldCap As String = "MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm.OpenHWConfigDialog.FileName & vbNewLine & myException.Message.ToString
-            Announcer.LogInfo(OldCap)
+            Dim OldCap As String = "MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm._openFileDialog.FileName & vbNewLine & myException.Message.ToString
+            Announcer.Report(OldCap)
         End Try
     End Sub
 

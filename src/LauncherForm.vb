@@ -34,14 +34,14 @@ Partial Friend NotInheritable Class LauncherForm
 
         ' Runs after the Select, so it replaces whatever preview the restored mode's
         ' CheckedChanged just set.
-        PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeOnePicture.Image
+        PreviewPicture.Image = My.Forms.ProductSelectionForm.DiyOemImage.Image
         ' Appends to the designer text, so the label reads "U Can Exit Application:<title>: in
         ' Quick Guide".
         ExitLabel.Text = ExitLabel.Text + ":" + My.Forms.MainForm.TitleLabel.Text + ": in Quick Guide"
         Me.TopMost = True
     End Sub
 
-    Private Sub LauncherForm_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub LauncherForm_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         ' Integer division maps MouseButtons to the old button codes. Left (&H100000) gives 1,
         ' Right (&H200000) gives 2, Middle (&H400000) gives 4.
         Dim Button As Short = eventArgs.Button \ &H100000
@@ -163,7 +163,7 @@ Partial Friend NotInheritable Class LauncherForm
         ScreenSampler.LoadApplicationState()
     End Sub
 
-    Private Sub HeaderLabel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub HeaderLabel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles HeaderLabel.MouseDown
         Dim Button As Short = eventArgs.Button \ &H100000
         Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         ' Converts pixels to twips. At 96 DPI there are 15 twips per pixel, so X = 10 px gives
@@ -193,10 +193,10 @@ Partial Friend NotInheritable Class LauncherForm
         ' the newly checked radio updates the preview.
         If eventSender.Checked Then
             SelectAlreadyChecked = True
-            PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeOnePicture.Image
+            PreviewPicture.Image = My.Forms.ProductSelectionForm.DiyOemImage.Image
         End If
     End Sub
-    Private Sub ModeOneRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub ModeOneRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeOneRadio.MouseDown
         Dim Button As Short = eventArgs.Button \ &H100000
         Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
@@ -205,92 +205,92 @@ Partial Friend NotInheritable Class LauncherForm
         ' CheckedChanged.
         If SelectAlreadyChecked Then Exit Sub
 
-        PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeOnePicture.Image
+        PreviewPicture.Image = My.Forms.ProductSelectionForm.DiyOemImage.Image
 
     End Sub
     Private Sub ModeOneAltRadio_CheckedChanged(eventSender As Object, eventArgs As EventArgs) Handles ModeOneAltRadio.CheckedChanged
         If IsLoading Then Exit Sub
         If eventSender.Checked Then
             SelectAlreadyChecked = True
-            PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeOneAltPicture.Image
+            PreviewPicture.Image = My.Forms.ProductSelectionForm.BasicImage.Image
         End If
     End Sub
-    Private Sub ModeOneAltRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub ModeOneAltRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeOneAltRadio.MouseDown
         Dim Button As Short = eventArgs.Button \ &H100000
         Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
         Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If SelectAlreadyChecked Then Exit Sub
 
-        PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeOneAltPicture.Image
+        PreviewPicture.Image = My.Forms.ProductSelectionForm.BasicImage.Image
 
     End Sub
     Private Sub ModeTwoRadio_CheckedChanged(eventSender As Object, eventArgs As EventArgs) Handles ModeTwoRadio.CheckedChanged
         If IsLoading Then Exit Sub
         If eventSender.Checked Then
             SelectAlreadyChecked = True
-            PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeTwoPicture.Image
+            PreviewPicture.Image = My.Forms.ProductSelectionForm.DmxProImage.Image
         End If
     End Sub
-    Private Sub ModeTwoRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub ModeTwoRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeTwoRadio.MouseDown
         Dim Button As Short = eventArgs.Button \ &H100000
         Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
         Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If SelectAlreadyChecked Then Exit Sub
 
-        PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeTwoPicture.Image
+        PreviewPicture.Image = My.Forms.ProductSelectionForm.DmxProImage.Image
 
     End Sub
     Private Sub ModeThreeRadio_CheckedChanged(eventSender As Object, eventArgs As EventArgs) Handles ModeThreeRadio.CheckedChanged
         If IsLoading Then Exit Sub
         If eventSender.Checked Then
             SelectAlreadyChecked = True
-            PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeThreePicture.Image
+            PreviewPicture.Image = My.Forms.ProductSelectionForm.DmxAllImage.Image
         End If
     End Sub
-    Private Sub ModeThreeRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub ModeThreeRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeThreeRadio.MouseDown
         Dim Button As Short = eventArgs.Button \ &H100000
         Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
         Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If SelectAlreadyChecked Then Exit Sub
 
-        PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeThreePicture.Image
+        PreviewPicture.Image = My.Forms.ProductSelectionForm.DmxAllImage.Image
 
     End Sub
     Private Sub ModeZeroRadio_CheckedChanged(eventSender As Object, eventArgs As EventArgs) Handles ModeZeroRadio.CheckedChanged
         If IsLoading Then Exit Sub
         If eventSender.Checked Then
             SelectAlreadyChecked = True
-            PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeZeroPicture.Image
+            PreviewPicture.Image = My.Forms.ProductSelectionForm.DemoPreview.Image
         End If
     End Sub
-    Private Sub ModeZeroRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub ModeZeroRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeZeroRadio.MouseDown
         Dim Button As Short = eventArgs.Button \ &H100000
         Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
         Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If SelectAlreadyChecked Then Exit Sub
 
-        PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeZeroPicture.Image
+        PreviewPicture.Image = My.Forms.ProductSelectionForm.DemoPreview.Image
 
     End Sub
     Private Sub ModeFourRadio_CheckedChanged(eventSender As Object, eventArgs As EventArgs) Handles ModeFourRadio.CheckedChanged
         If IsLoading Then Exit Sub
         If eventSender.Checked Then
             SelectAlreadyChecked = True
-            PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeFourPicture.Image
+            PreviewPicture.Image = My.Forms.ProductSelectionForm.DemoImage.Image
         End If
     End Sub
-    Private Sub ModeFourRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub ModeFourRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeFourRadio.MouseDown
         Dim Button As Short = eventArgs.Button \ &H100000
         Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
         Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If SelectAlreadyChecked Then Exit Sub
 
-        PreviewPicture.Image = My.Forms.PreviewImagesForm.ModeFourPicture.Image
+        PreviewPicture.Image = My.Forms.ProductSelectionForm.DemoImage.Image
 
     End Sub
     Private Sub PreviewPanel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles PreviewPanel.MouseDown

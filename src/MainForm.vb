@@ -1,4 +1,4 @@
-Partial Class LightingControlForm
+Partial Class MainForm
     Inherits System.Windows.Forms.Form
 #Region "Components"
     ''' <summary>
@@ -50,4 +50,64 @@ Partial Class LightingControlForm
     Public WithEvents groupBox10 As System.Windows.Forms.GroupBox
     Public WithEvents rbThemeReflect As System.Windows.Forms.RadioButton
 #End Region
+    ''' <summary>The hour that the output timer last checked the energy schedule in; -1 before the first tick.</summary>
+    Private lastHour As Integer = -1
+
+    ''' <summary>
+    ''' Loads the saved state, which starts the output mode, creates the hardware panel, whose timer
+    ''' refreshes the ports from startup, and starts the output timer.
+    ''' </summary>
+    Private Sub InitializeForm()
+        TitleLabel.Text = My.Application.Info.Title
+        Text = TitleLabel.Text
+        ScreenSampler.LoadApplicationState()
+        ConfigStore.FixMyPortsPortsPortsText()
+        heartbeatTimer.Start()
+    End Sub
+
+    Private Sub heartbeatTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles heartbeatTimer.Tick
+        If Now.Hour <> lastHour Then
+            lastHour = Now.Hour
+            ScreenSampler.UpdateScheduleState()
+        End If
+        FtdiBridge.RunCycle()
+    End Sub
+
+    Private Sub lblSelectDevice_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblSelectDevice.Click
+        My.Forms.LauncherForm.Show()
+    End Sub
+
+    Private Sub lblHwConfig_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblHwConfig.Click
+        AppSettings.HardwareConfigVisible = True
+        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.UpdateHardwareConfigurations()
+        My.Forms.HardwareConfigForm.Show()
+    End Sub
+
+    Private Sub lblPower_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblPower.Click
+        AppSettings.pnlPowerScheduler = True
+        My.Forms.PowerScheduleForm.Show()
+    End Sub
+
+    Private Sub lblMonitor_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblMonitor.Click
+        My.Forms.MonitorForm.Show()
+    End Sub
+
+    Private Sub lblActivation_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblActivation.Click
+        My.Forms.ControlCalbeRix.Show()
+    End Sub
+
+    ''' <summary>Resets and closes the outputs of the current mode, then ends the program.</summary>
+    Public Sub ExitMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitMenuItem.Click
+        AppSettings.IsClosing = True
+        heartbeatTimer.Stop()
+        If AppSettings.SelectType = 3 Then
+            DmxDriver.ShutdownDevice()
+        Else
+            DmxController.ResetChannels()
+        End If
+        FtdiBridge.CloseChannels()
+        notifyIcon.Visible = False
+        Application.Exit()
+    End Sub
 End Class

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Partial Friend NotInheritable Class LightingControlForm
+Partial Friend NotInheritable Class MainForm
     Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
     <System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
@@ -130,5 +130,112 @@ Partial Friend NotInheritable Class LightingControlForm
     Friend WithEvents rbZM20 As System.Windows.Forms.RadioButton
     Friend WithEvents rbZM10 As System.Windows.Forms.RadioButton
     Friend WithEvents tmrArcadeEffects As System.Windows.Forms.Timer
+    Public WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents notifyMenu As System.Windows.Forms.ContextMenuStrip
+    Public WithEvents mnu_Demo As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    'The controls that the program uses, laid out simply: title, the panel links, the port colours,
+    'the status line and the log view.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Me.TitleLabel = New System.Windows.Forms.Label
+        Me.lblSelectDevice = New System.Windows.Forms.Label
+        Me.lblHwConfig = New System.Windows.Forms.Label
+        Me.lblPower = New System.Windows.Forms.Label
+        Me.lblMonitor = New System.Windows.Forms.Label
+        Me.lblActivation = New System.Windows.Forms.Label
+        Me.lblLog = New System.Windows.Forms.Label
+        Me.lstReleaseInfo = New System.Windows.Forms.TextBox
+        Me.pictureBox1 = New System.Windows.Forms.PictureBox
+        Me.pictureBox2 = New System.Windows.Forms.PictureBox
+        Me.pictureBox3 = New System.Windows.Forms.PictureBox
+        Me.pictureBox4 = New System.Windows.Forms.PictureBox
+        Me.pictureBox5 = New System.Windows.Forms.PictureBox
+        Me.pictureBox6 = New System.Windows.Forms.PictureBox
+        Me.pictureBox7 = New System.Windows.Forms.PictureBox
+        Me.pictureBox8 = New System.Windows.Forms.PictureBox
+        Me.pictureBox9 = New System.Windows.Forms.PictureBox
+        Me.pictureBox10 = New System.Windows.Forms.PictureBox
+        Me.heartbeatTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.notifyIcon = New System.Windows.Forms.NotifyIcon(Me._components)
+        Me.notifyMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.mnu_Demo = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me._openFileDialog = New System.Windows.Forms.OpenFileDialog
+        Me._saveFileDialog = New System.Windows.Forms.SaveFileDialog
+        Me.SuspendLayout()
+        '
+        'TitleLabel
+        '
+        Me.TitleLabel.Font = New System.Drawing.Font(Me.Font, System.Drawing.FontStyle.Bold)
+        Me.TitleLabel.Location = New System.Drawing.Point(8, 8)
+        Me.TitleLabel.Size = New System.Drawing.Size(400, 20)
+        '
+        'panel links
+        '
+        Me.lblSelectDevice.Location = New System.Drawing.Point(8, 36)
+        Me.lblSelectDevice.Text = "Select device"
+        Me.lblHwConfig.Location = New System.Drawing.Point(8, 60)
+        Me.lblHwConfig.Text = "Hardware configuration"
+        Me.lblPower.Location = New System.Drawing.Point(8, 84)
+        Me.lblPower.Text = "Energy saver"
+        Me.lblMonitor.Location = New System.Drawing.Point(8, 108)
+        Me.lblMonitor.Text = "Channel monitor"
+        Me.lblActivation.Location = New System.Drawing.Point(8, 132)
+        Me.lblActivation.Text = "Activation"
+        For Each link As System.Windows.Forms.Label In New System.Windows.Forms.Label() {Me.lblSelectDevice, Me.lblHwConfig, Me.lblPower, Me.lblMonitor, Me.lblActivation}
+            link.Size = New System.Drawing.Size(400, 20)
+            link.ForeColor = System.Drawing.Color.Blue
+            link.Font = New System.Drawing.Font(Me.Font, System.Drawing.FontStyle.Underline)
+        Next
+        '
+        'port colours
+        '
+        Dim x As Integer = 8
+        For Each port As System.Windows.Forms.PictureBox In New System.Windows.Forms.PictureBox() {Me.pictureBox1, Me.pictureBox2, Me.pictureBox3, Me.pictureBox4, Me.pictureBox5, Me.pictureBox6, Me.pictureBox7, Me.pictureBox8, Me.pictureBox9, Me.pictureBox10}
+            port.Name = "pictureBox" & (x \ 40 + 1)
+            port.Location = New System.Drawing.Point(x, 160)
+            port.Size = New System.Drawing.Size(32, 32)
+            port.BackColor = System.Drawing.Color.Black
+            port.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+            Me.Controls.Add(port)
+            x = x + 40
+        Next
+        '
+        'lblLog
+        '
+        Me.lblLog.Location = New System.Drawing.Point(8, 200)
+        Me.lblLog.Size = New System.Drawing.Size(400, 20)
+        '
+        'lstReleaseInfo
+        '
+        Me.lstReleaseInfo.Location = New System.Drawing.Point(8, 224)
+        Me.lstReleaseInfo.Size = New System.Drawing.Size(400, 96)
+        Me.lstReleaseInfo.Multiline = True
+        Me.lstReleaseInfo.ReadOnly = True
+        Me.lstReleaseInfo.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        '
+        'heartbeatTimer
+        '
+        Me.heartbeatTimer.Interval = 100
+        '
+        'notifyIcon
+        '
+        Me.mnu_Demo.Text = "Demo"
+        Me.ExitMenuItem.Text = "Exit"
+        Me.notifyMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnu_Demo, Me.ExitMenuItem})
+        Me.notifyIcon.ContextMenuStrip = Me.notifyMenu
+        Me.notifyIcon.Icon = Me.Icon
+        Me.notifyIcon.Visible = True
+        '
+        'MainForm
+        '
+        Me.ClientSize = New System.Drawing.Size(416, 328)
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.TitleLabel, Me.lblSelectDevice, Me.lblHwConfig, Me.lblPower, Me.lblMonitor, Me.lblActivation, Me.lblLog, Me.lstReleaseInfo})
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.Name = "MainForm"
+        Me.ResumeLayout(False)
+    End Sub
 #End Region
 End Class

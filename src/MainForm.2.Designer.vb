@@ -1,4 +1,4 @@
-Partial Class LightingControlForm
+Partial Class MainForm
 	Inherits System.Windows.Forms.Form
 	Public WithEvents frame5 As System.Windows.Forms.GroupBox
 	Public WithEvents chkNoColorInfo As System.Windows.Forms.CheckBox

@@ -1,0 +1,4 @@
+''' <summary>A form of the program that the launcher hides when it starts a mode.</summary>
+Friend Class SearchForm
+    Inherits System.Windows.Forms.Form
+End Class

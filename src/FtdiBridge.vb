@@ -25,7 +25,7 @@ Module FtdiBridge
     ''' </summary>
     Public Declare Function FT_Write Lib "FTD2XX.DLL" Alias "FT_Write" _
         (ByVal ftHandle As Integer, _
-        <MarshalAsAttribute(UnmanagedType.VBByRefStr)> ByRef lpBuffer As String, _
+        <MarshalAsAttribute(UnmanagedType.CustomMarshaler, MarshalTypeRef:=GetType(AnsiFrameMarshaler))> ByVal lpBuffer As String, _
         ByVal dwBuffSize As Integer, _
         ByRef lpdwBytesWritten As Integer) As Integer
     Public Declare Function FT_GetQueueStatus Lib "FTD2XX.DLL" Alias "FT_GetQueueStatus" _

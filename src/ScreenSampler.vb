@@ -27,6 +27,8 @@ Module ScreenSampler
         ConfigLoader.LoadBlockConfig(Path.Combine(My.Application.Info.DirectoryPath, "BlockFilters.csv"))
         ConfigStore.ResetHWConfig(ConfigStore.DefaultFile())
 
+        ' The mode starts afresh: the previous one may be left marked active (modes 0 and 4 close nothing).
+        FtdiBridge.IsActive = False
         Select Case AppSettings.SelectType
             Case 1, 2
                 DmxController.ScanDevices()
@@ -35,7 +37,6 @@ Module ScreenSampler
             Case Else
                 FtdiBridge.IsActive = True
         End Select
-        UpdateScheduleState()
     End Sub
 
     ''' <summary>The hour 0 to 23 of a 12-hour text such as "7:00 AM", as the energy panel reads it.</summary>

@@ -79,22 +79,6 @@ static struct device *lookup(int handle)
     return ok ? &devices[handle - 1] : NULL;
 }
 
-/* Next character of a UTF-8 string as one byte (code points are <= 0xFF
-   here). Malformed bytes are taken as they are. */
-static unsigned char next_char(const unsigned char **pp)
-{
-    const unsigned char *p = *pp;
-    unsigned cp = *p++;
-    int extra = cp >= 0xF0 ? 3 : cp >= 0xE0 ? 2 : cp >= 0xC0 ? 1 : 0, i;
-    for (i = 0; i < extra && (p[i] & 0xC0) == 0x80; i++)
-        ;
-    if (extra && i == extra)
-        for (cp &= 0x3F >> extra; extra-- > 0; p++)
-            cp = cp << 6 | (*p & 0x3F);
-    *pp = p;
-    return (unsigned char)cp;
-}
-
 /* ---- FTD2XX ---- */
 int FT_ListDevices(int *count, char *arg2, int flags)
 {
@@ -151,11 +135,11 @@ int FT_Write(int handle, char *buffer, int size, int *written)
         log_line("FT_Write handle %d: write failed (DEVICE_STUB_FAIL_WRITES=1)", handle);
         return FT_IO_ERROR;
     }
-    /* Decode and log size characters; a zero level is a NUL inside the frame. */
+    /* The frame arrives one byte a character; a zero level is a NUL inside it. */
     f = log_open();
     fprintf(f, "FT_Write handle %d:", handle);
     for (n = 0; n < size; n++)
-        fprintf(f, " %02X", next_char(&p));
+        fprintf(f, " %02X", p[n]);
     log_close(f);
     *written = n;
     if (n > 0)

@@ -6,7 +6,7 @@ Imports System.IO
 ''' </summary>
 Module Announcer
 
-    Public ReadOnly LogFile As String = Path.Combine(Application.LocalUserAppDataPath, "App.log")
+    Private ReadOnly LogFile As String = Path.Combine(Application.LocalUserAppDataPath, "App.log")
 
     Public Sub Report(ByVal text As String)
         Try

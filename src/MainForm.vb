@@ -106,7 +106,6 @@ Partial Class MainForm
         Else
             DmxController.ResetChannels()
         End If
-        FtdiBridge.CloseChannels()
         notifyIcon.Visible = False
         Application.Exit()
     End Sub

@@ -69,10 +69,9 @@ Module ConfigLoader
         message = ":: valid filter file not found"
         Announcer.Report(message)
 
-        ' Rows already read are overwritten too, and every channel then follows channel 1, not
-        ' itself.
+        ' Rows already read are overwritten too, and every channel then follows itself.
         For index = 1 To 256
-            AppSettings.Patch(index) = 1
+            AppSettings.Patch(index) = index
         Next index
 
     End Sub

@@ -74,6 +74,7 @@ Module DmxDriver
         Else
             Text = " > Dmx4allFindInterface ERROR (hardware problem!)"
             Call Announcer.Report(Text)
+            Call Dmx4allDllClose()
             Exit Sub
         End If
 
@@ -94,6 +95,7 @@ Module DmxDriver
             ElseIf cBytesReturned = 0 Then
                 Text = " > no LPT nor USB device attached"
                 Call Announcer.Report(Text)
+                Call Dmx4allDllClose()
                 Exit Sub
             Else
                 Call Announcer.Report(Text)
@@ -104,6 +106,7 @@ Module DmxDriver
         Else
             Text = " > Dmx4allGetComParameters ERROR (hardware problem!)"
             Call Announcer.Report(Text)
+            Call Dmx4allDllClose()
 
             Exit Sub
 
@@ -178,11 +181,11 @@ mwD4Ainiterr:
         AppSettings.DmxValues(AppSettings.FixedChannel3) = AppSettings.FixedValue3
         AppSettings.DmxValues(AppSettings.FixedChannel4) = AppSettings.FixedValue4
 
+        ' Each channel takes its source's level from before this pass. With Patch(2)=7 and
+        ' Patch(5)=2, channel 5 gets the old level of channel 2.
+        Dim levels() As Integer = AppSettings.DmxValues.Clone()
         For channelIndex = 1 To AppSettings.ChannelCount
-            ' Patching runs in place in ascending order, so a source channel below the target may
-            ' already be patched in this pass. With Patch(2)=7 and Patch(5)=2, channel 5 gets the
-            ' old level of channel 7.
-            AppSettings.DmxValues(channelIndex) = AppSettings.DmxValues(AppSettings.Patch(channelIndex))
+            AppSettings.DmxValues(channelIndex) = levels(AppSettings.Patch(channelIndex))
             If AppSettings.ChannelOverrides(channelIndex).Enabled Then
                 AppSettings.DmxValues(channelIndex) = AppSettings.ChannelOverrides(channelIndex).Value
             End If
@@ -190,12 +193,13 @@ mwD4Ainiterr:
 
         ' Type 4 skips the driver output, but the monitor text is still built.
         If AppSettings.SelectType <> 4 Then
+            success = True
             For channelIndex = 1 To AppSettings.ChannelCount
                 ' CByte throws for a level outside 0 to 255.
-                success = Dmx4allSetDmxCh(CShort(channelIndex), CByte(AppSettings.DmxValues(channelIndex)))
+                success = Dmx4allSetDmxCh(CShort(channelIndex), CByte(AppSettings.DmxValues(channelIndex))) And success
             Next
-            ' This tests only the result of the last Dmx4allSetDmxCh call, and the driver's error
-            ' code is used as an index into Fehler.
+            ' Any failed Dmx4allSetDmxCh call is reported, and the driver's last error code is
+            ' used as an index into Fehler.
             If Not success Then
                 Text = StringTable.GetString(-178060734) & Fehler(Dmx4allLastError())
                 Call Announcer.Report(Text)

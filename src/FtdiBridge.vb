@@ -104,7 +104,7 @@ Module FtdiBridge
                                     ' After the third failure the whole set is closed and
                                     ' rescanned. CloseChannels clears IsActive, so no cycle runs
                                     ' until it is set again.
-                                    Dim message As String = ";" + Announcer.FormatValue(index, 0) + ";controller " + DmxController.Buffers.Connected(index).ToString + ";error " + Str(LastStatus)
+                                    Dim message As String = ";" + Announcer.FormatValue(index, 0) + ";controller " + DmxController.Buffers.Labels(index) + ";error " + Str(LastStatus)
                                     Announcer.Report(message)
                                     My.Forms.NoDeviceForm.Show()
                                     CloseChannels()
@@ -129,6 +129,7 @@ Module FtdiBridge
         Catch ex As Exception
             Dim message As String = "#ad-f-" + ex.Message.ToString
             Announcer.Report(message)
+            busy = False
         End Try
     End Sub
 
@@ -185,10 +186,10 @@ Module FtdiBridge
     ''' and push the driver's channel values, and mode 0 does nothing.
     ''' </summary>
     Sub WriteFrame(ByRef frame As String, ByRef handle As Integer)
+        Static busy As Boolean
         Try
             If AppSettings.IsPaused = True Then Exit Sub
             If IsActive = False Then Exit Sub
-            Static busy As Boolean
             If busy = True Then Exit Sub
             busy = True
             Dim written As Integer = 0
@@ -230,7 +231,9 @@ Module FtdiBridge
             busy = False
 
         Catch ex As Exception
-
+            Dim message As String = "#ad-f-" + ex.Message.ToString
+            Announcer.Report(message)
+            busy = False
         End Try
 
     End Sub
@@ -308,16 +311,16 @@ Module FtdiBridge
             AppSettings.DmxValues(AppSettings.FixedChannel3) = AppSettings.FixedValue3
             AppSettings.DmxValues(AppSettings.FixedChannel4) = AppSettings.FixedValue4
             Dim index As Integer
+            Dim levels() As Integer = AppSettings.DmxValues.Clone()
             For index = 1 To AppSettings.ChannelCount
                 ' Fixed-density channels, flagged by LoadBlockConfig, take their value clamped to
                 ' 0 to 255; the others copy the channel named in ady.
                 If AppSettings.ChannelOverrides(index).Enabled = True Then
                     AppSettings.DmxValues(index) = AppSettings.ChannelOverrides(index).Value
                 Else
-                    ' Channels run in ascending order, so a follower pointing at a higher channel
-                    ' reads that channel's value from before this pass. A channel that follows
-                    ' itself keeps its value.
-                    AppSettings.DmxValues(index) = AppSettings.DmxValues(AppSettings.Patch(index))
+                    ' A follower reads its channel's value from before this pass, whatever the
+                    ' order. A channel that follows itself keeps its value.
+                    AppSettings.DmxValues(index) = levels(AppSettings.Patch(index))
                 End If
             Next
 

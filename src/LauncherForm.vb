@@ -15,6 +15,9 @@ Partial Friend NotInheritable Class LauncherForm
     Dim SelectAlreadyChecked As Boolean
 
     Private Sub LauncherForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        ' The designer checks ModeZeroRadio, so its preview comes first; restoring another mode
+        ' replaces it through that radio's CheckedChanged.
+        PreviewPicture.Image = My.Forms.ProductSelectionForm.DemoPreview.Image
         ' Restores the saved mode. Values outside 0 to 4 fall back to ModeOneRadio. No value
         ' selects ModeOneAltRadio, because that radio saves SelectType 1.
         Select Case AppSettings.SelectType
@@ -32,9 +35,6 @@ Partial Friend NotInheritable Class LauncherForm
                 ModeOneRadio.Checked = True
         End Select
 
-        ' Runs after the Select, so it replaces whatever preview the restored mode's
-        ' CheckedChanged just set.
-        PreviewPicture.Image = My.Forms.ProductSelectionForm.DiyOemImage.Image
         ' Appends to the designer text, so the label reads "U Can Exit Application:<title>: in
         ' Quick Guide".
         ExitLabel.Text = ExitLabel.Text + ":" + My.Forms.MainForm.TitleLabel.Text + ": in Quick Guide"

@@ -33,19 +33,19 @@ Public Class AppTests
     ' ---- job 2: launcher ----
 
     <Theory>
-    <InlineData(0, "ModeZeroRadio")>
-    <InlineData(1, "ModeOneRadio")>
-    <InlineData(2, "ModeTwoRadio")>
-    <InlineData(3, "ModeThreeRadio")>
-    <InlineData(4, "ModeFourRadio")>
-    <InlineData(7, "ModeOneRadio")>
-    Public Sub LauncherLoadChecksTheStoredMode(ByVal mode As Integer, ByVal radio As String)
+    <InlineData(0, "ModeZeroRadio", "DemoPreview")>
+    <InlineData(1, "ModeOneRadio", "DiyOemImage")>
+    <InlineData(2, "ModeTwoRadio", "DmxProImage")>
+    <InlineData(3, "ModeThreeRadio", "DmxAllImage")>
+    <InlineData(4, "ModeFourRadio", "DemoImage")>
+    <InlineData(7, "ModeOneRadio", "DiyOemImage")>
+    Public Sub LauncherLoadChecksTheStoredModeAndShowsItsPreview(ByVal mode As Integer, ByVal radio As String, ByVal image As String)
         AppSettings.SelectType = mode
         Using launcher As New LauncherForm()
             TestEnv.Handler(launcher, "LauncherForm_Load")
 
             Assert.True(TestEnv.Member(Of RadioButton)(launcher, radio).Checked)
-            Assert.Same(My.MyProject.Forms.ProductSelectionForm.DiyOemImage.Image, launcher.PreviewPicture.Image)
+            Assert.Same(TestEnv.Member(Of PictureBox)(My.MyProject.Forms.ProductSelectionForm, image).Image, launcher.PreviewPicture.Image)
             Assert.EndsWith(":" & TestEnv.Title & ": in Quick Guide", launcher.ExitLabel.Text)
         End Using
     End Sub

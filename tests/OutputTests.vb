@@ -58,11 +58,11 @@ Public Class OutputTests
         AppSettings.FixedChannel1 = 3 : AppSettings.FixedValue1 = 200
         AppSettings.Patch(5) = 3            ' follows the fixed slot: this cycle's 200
         AppSettings.Patch(2) = 7            ' follows a higher channel: its level from before the pass
-        AppSettings.Patch(4) = 2            ' follows a lower channel: already patched
+        AppSettings.Patch(4) = 2            ' follows a lower, patched channel: still its level from before the pass
         AppSettings.ChannelOverrides(7) = New AppSettings.ChannelOverride With {.Enabled = True, .Value = 42}
         AppSettings.Patch(7) = 1
 
-        Assert.Equal(TestEnv.Frame(9, 77, 200, 77, 200, 0, 42), FtdiBridge.BuildConfigString())
+        Assert.Equal(TestEnv.Frame(9, 77, 200, 0, 200, 0, 42), FtdiBridge.BuildConfigString())
     End Sub
 
     <Theory>
@@ -146,6 +146,37 @@ Public Class OutputTests
         Assert.True(FtdiBridge.IsActive)
     End Sub
 
+    <Fact>
+    Public Sub ProbeChannelsWritesAgainAfterAnError()
+        TestEnv.Reset(1)
+        DmxController.Buffers.Status(0) = TestEnv.OpenDevice(0)
+        DmxController.Buffers.Connected(0) = True
+        Dim names As String() = DmxController.Buffers.Names
+        DmxController.Buffers.Names = Nothing
+        FtdiBridge.ProbeChannels()
+
+        DmxController.Buffers.Names = names
+        names(0) = TestEnv.Frame(5)
+        FtdiBridge.ProbeChannels()
+
+        Assert.Equal({TestEnv.WriteLog(1, TestEnv.Frame(5))}, TestEnv.NewWrites())
+    End Sub
+
+    <Fact>
+    Public Sub WriteFrameSendsAgainAfterAnError()
+        TestEnv.Reset(3)
+        FtdiBridge.IsActive = True
+        DmxDriver.PushChannelValues()              ' the interface now holds zeros
+        TestEnv.MarkLog()
+        AppSettings.DmxValues(1) = 300             ' no DMX level: CByte throws
+        FtdiBridge.WriteFrame("", 0)
+
+        AppSettings.DmxValues(1) = 30
+        FtdiBridge.WriteFrame("", 0)
+
+        Assert.Equal({"Dmx4allSetDmxCh 1: 1E"}, TestEnv.NewLog())
+    End Sub
+
     <Theory>
     <InlineData(0, "", True)>
     <InlineData(1, "FT_Close handle 1", False)>
@@ -215,7 +246,7 @@ Public Class OutputTests
     <Theory>
     <InlineData(3)>
     <InlineData(4)>
-    Public Sub PushChannelValuesPatchesInPlaceAndAppliesOverrides(ByVal mode As Integer)
+    Public Sub PushChannelValuesPatchesFromTheLevelsBeforeThePassAndAppliesOverrides(ByVal mode As Integer)
         TestEnv.Reset(3)
         AppSettings.ChannelCount = 7
         FtdiBridge.IsActive = True
@@ -229,11 +260,11 @@ Public Class OutputTests
 
         DmxDriver.PushChannelValues()
 
-        Assert.Equal({0, 70, 99, 0, 70, 33, 70}, Enumerable.Range(1, 7).Select(Function(i) AppSettings.DmxValues(i)))
-        Dim expectedLog As String() = If(mode = 3, {"Dmx4allSetDmxCh 2: 46", "Dmx4allSetDmxCh 3: 63", "Dmx4allSetDmxCh 5: 46", "Dmx4allSetDmxCh 6: 21", "Dmx4allSetDmxCh 7: 46"}, New String() {})
+        Assert.Equal({0, 70, 99, 0, 20, 33, 70}, Enumerable.Range(1, 7).Select(Function(i) AppSettings.DmxValues(i)))
+        Dim expectedLog As String() = If(mode = 3, {"Dmx4allSetDmxCh 2: 46", "Dmx4allSetDmxCh 3: 63", "Dmx4allSetDmxCh 5: 14", "Dmx4allSetDmxCh 6: 21", "Dmx4allSetDmxCh 7: 46"}, New String() {})
         Assert.Equal(expectedLog, TestEnv.NewLog())
         Const s As String = "{-178054007}", e As String = "{-178060770}"
-        Assert.Equal("0" & s & "70" & s & "99" & s & e & "0" & s & "70" & s & "33" & s & e & "70" & s, My.MyProject.Forms.MonitorForm.txt_Channels.Text)
+        Assert.Equal("0" & s & "70" & s & "99" & s & e & "0" & s & "20" & s & "33" & s & e & "70" & s, My.MyProject.Forms.MonitorForm.txt_Channels.Text)
     End Sub
 
     <Theory>

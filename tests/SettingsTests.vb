@@ -48,12 +48,12 @@ Public Class SettingsTests
     <Theory>
     <InlineData(-1)>
     <InlineData(100)>
-    Public Sub LoadChannelConfigWithoutAFullTableMakesEveryChannelFollowChannelOne(ByVal rows As Integer)
+    Public Sub LoadChannelConfigWithoutAFullTableMakesEveryChannelFollowItself(ByVal rows As Integer)
         Dim file As String = If(rows < 0, Path.Combine(Path.GetTempPath(), "missing-filters.csv"), ChannelFile(rows, "9"))
 
         ConfigLoader.LoadChannelConfig(file)
 
-        Assert.All(Enumerable.Range(1, 256), Sub(i) Assert.Equal(1, AppSettings.Patch(i)))
+        Assert.All(Enumerable.Range(1, 256), Sub(i) Assert.Equal(i, AppSettings.Patch(i)))
     End Sub
 
     <Theory>

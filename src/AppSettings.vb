@@ -15,7 +15,7 @@ Module AppSettings
     Public Patch(256) As Integer
     Public ChannelOverrides(256) As ChannelOverride
     ''' <summary>Highest channel that the filter files use.</summary>
-    Public aea As Integer
+    Public HighestFilterChannel As Integer
 
     Public FixedChannel1 As Integer
     Public FixedChannel2 As Integer

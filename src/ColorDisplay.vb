@@ -1,7 +1,7 @@
 ''' <summary>Mode 0 (cosmics): the port colours are painted on the main window instead of sent to a device.</summary>
 Module ColorDisplay
 
-    Public Sub dz()
+    Public Sub PaintPorts()
         For port As Integer = 0 To 9
             PortBox(port).BackColor = Color.FromArgb(ConfigStore.Mportscolor.red(port), ConfigStore.Mportscolor.green(port), ConfigStore.Mportscolor.blue(port))
         Next port

@@ -52,8 +52,8 @@ Module ConfigLoader
                 message = ";" + Announcer.FormatValue(AppSettings.Patch(index), 0) + ";" + Announcer.FormatValue(index, 0) + ";" + label
                 Announcer.Report(message)
 
-                ' aea is only raised here, never lowered.
-                If AppSettings.Patch(index) > AppSettings.aea Then AppSettings.aea = AppSettings.Patch(index)
+                ' HighestFilterChannel is only raised here, never lowered.
+                If AppSettings.Patch(index) > AppSettings.HighestFilterChannel Then AppSettings.HighestFilterChannel = AppSettings.Patch(index)
 
             End If
 
@@ -119,7 +119,7 @@ Module ConfigLoader
                 message = ";" + Announcer.FormatValue(index, 0) + ";" + Announcer.FormatValue(AppSettings.ChannelOverrides(index).Value, 0) + ";" + label
                 Announcer.Report(message)
 
-                If index > AppSettings.aea Then AppSettings.aea = index
+                If index > AppSettings.HighestFilterChannel Then AppSettings.HighestFilterChannel = index
 
             Else
 

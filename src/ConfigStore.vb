@@ -48,7 +48,7 @@ Module ConfigStore
     ''' Turns the port colours through HWConfig into the levels of channels 2w+1 and 2w+2 of wire w,
     ''' and into the frame of slot w, laid out as BuildConfigString lays out the single dye frame.
     ''' </summary>
-    Public Sub er()
+    Public Sub ApplyPortColours()
         Dim wire As Integer
         For wire = 0 To 9
             AppSettings.DmxValues(2 * wire + 1) = PortLevel(wire, HWConfig.Channel1(wire))
@@ -71,7 +71,7 @@ Module ConfigStore
                     SetPort(port, 255, 255, 255, 255, 255, 0)
             End Select
         Next port
-        er()
+        ApplyPortColours()
     End Sub
 
     Public Sub SetPort(ByVal port As Integer, ByVal red As Integer, ByVal green As Integer, ByVal blue As Integer, ByVal intensity As Integer, ByVal white As Integer, ByVal amber As Integer)
@@ -84,7 +84,7 @@ Module ConfigStore
     End Sub
 
     ''' <summary>Each port's text on the panel: its two channel numbers and their levels.</summary>
-    Public Sub FixMyPortsPortsPortsText()
+    Public Sub RefreshPortTexts()
         Dim wire As Integer
         For wire = 0 To 9
             My.Forms.HardwareConfigForm.Controls.Find("PortTextBox" & wire, True)(0).Text = (2 * wire + 1) & ": " & AppSettings.DmxValues(2 * wire + 1) & "   " & (2 * wire + 2) & ": " & AppSettings.DmxValues(2 * wire + 2)

@@ -57,7 +57,7 @@ Module FtdiBridge
         CycleCount = CycleCount + 1
         Select Case AppSettings.SelectType
             Case 1
-                ConfigStore.er()
+                ConfigStore.ApplyPortColours()
                 ProbeChannels()
 
             Case 2
@@ -67,8 +67,8 @@ Module FtdiBridge
                 DmxDriver.PushChannelValues()
 
             Case 0
-                ConfigStore.er()
-                ColorDisplay.dz()
+                ConfigStore.ApplyPortColours()
+                ColorDisplay.PaintPorts()
 
             Case 4
                 DmxDriver.PushChannelValues()

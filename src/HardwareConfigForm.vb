@@ -82,7 +82,7 @@ Friend Class HardwareConfigForm
         ConfigStore.MyPalette = 0
         ' Rebuilds the port text before the cleared palette is persisted and the label turns grey
         ' (&H808080).
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         SaveSetting((My.Application.Info.Title), "Settings", "Style", CStr(ConfigStore.MyPalette))
         ClearLabel.BackColor = System.Drawing.ColorTranslator.FromOle(&H808080)
     End Sub
@@ -203,7 +203,7 @@ Friend Class HardwareConfigForm
             End If
             ' These run after both branches, so a rejected file name still refreshes the text and
             ' configurations. An exception thrown earlier in the block skips them.
-            ConfigStore.FixMyPortsPortsPortsText()
+            ConfigStore.RefreshPortTexts()
             ConfigStore.UpdateHardwareConfigurations()
         Catch myException As System.Exception
             Dim OldCap As String = "MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm._openFileDialog.FileName & vbNewLine & myException.Message.ToString
@@ -219,140 +219,140 @@ Friend Class HardwareConfigForm
     Private Sub Wire0Channel1Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire0Channel1Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel1(0) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire0Channel1Combo, Wire0Channel1Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire0Channel2Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire0Channel2Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel2(0) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire0Channel2Combo, Wire0Channel2Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire1Channel1Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire1Channel1Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel1(1) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire1Channel1Combo, Wire1Channel1Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire1Channel2Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire1Channel2Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel2(1) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire1Channel2Combo, Wire1Channel2Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire2Channel1Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire2Channel1Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel1(2) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire2Channel1Combo, Wire2Channel1Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire2Channel2Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire2Channel2Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel2(2) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire2Channel2Combo, Wire2Channel2Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire3Channel1Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire3Channel1Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel1(3) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire3Channel1Combo, Wire3Channel1Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire3Channel2Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire3Channel2Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel2(3) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire3Channel2Combo, Wire3Channel2Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire4Channel1Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire4Channel1Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel1(4) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire4Channel1Combo, Wire4Channel1Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire4Channel2Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire4Channel2Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel2(4) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire4Channel2Combo, Wire4Channel2Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire5Channel1Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire5Channel1Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel1(5) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire5Channel1Combo, Wire5Channel1Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire5Channel2Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire5Channel2Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel2(5) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire5Channel2Combo, Wire5Channel2Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire6Channel1Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire6Channel1Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel1(6) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire6Channel1Combo, Wire6Channel1Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire6Channel2Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire6Channel2Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel2(6) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire6Channel2Combo, Wire6Channel2Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire7Channel1Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire7Channel1Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel1(7) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire7Channel1Combo, Wire7Channel1Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire7Channel2Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire7Channel2Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel2(7) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire7Channel2Combo, Wire7Channel2Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire8Channel1Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire8Channel1Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel1(8) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire8Channel1Combo, Wire8Channel1Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire8Channel2Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire8Channel2Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel2(8) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire8Channel2Combo, Wire8Channel2Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire9Channel1Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire9Channel1Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel1(9) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire9Channel1Combo, Wire9Channel1Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 
     Private Sub Wire9Channel2Combo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Wire9Channel2Combo.SelectedIndexChanged
         If InitializingPorts Then Exit Sub
         ConfigStore.HWConfig.Channel2(9) = ConfigStore.ChannelFromName(VB6.GetItemString(Wire9Channel2Combo, Wire9Channel2Combo.SelectedIndex))
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         FtdiBridge.RunCycle()
     End Sub
 

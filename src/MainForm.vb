@@ -61,7 +61,7 @@ Partial Class MainForm
         TitleLabel.Text = My.Application.Info.Title
         Text = TitleLabel.Text
         ScreenSampler.LoadApplicationState()
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         heartbeatTimer.Start()
     End Sub
 
@@ -79,7 +79,7 @@ Partial Class MainForm
 
     Private Sub lblHwConfig_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblHwConfig.Click
         AppSettings.HardwareConfigVisible = True
-        ConfigStore.FixMyPortsPortsPortsText()
+        ConfigStore.RefreshPortTexts()
         ConfigStore.UpdateHardwareConfigurations()
         My.Forms.HardwareConfigForm.Show()
     End Sub

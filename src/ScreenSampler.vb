@@ -71,7 +71,7 @@ Module ScreenSampler
             For port As Integer = 0 To 9
                 ConfigStore.SetPort(port, 0, 0, 0, 0, 0, 0)
             Next port
-            ConfigStore.er()
+            ConfigStore.ApplyPortColours()
             FtdiBridge.RunCycle()
             AppSettings.IsPaused = True
             Announcer.Report(":: lights off until " & AppSettings.ONafter)

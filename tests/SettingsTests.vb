@@ -33,7 +33,7 @@ Public Class SettingsTests
     <InlineData("-3", 1)>
     <InlineData("300", 256)>
     Public Sub LoadChannelConfigReadsAndClampsTheFollowers(ByVal follower As String, ByVal expected As Integer)
-        AppSettings.aea = 0
+        AppSettings.HighestFilterChannel = 0
         AppSettings.Patch(5) = 77
         AppSettings.Patch(6) = 77
 
@@ -42,7 +42,7 @@ Public Class SettingsTests
         Assert.Equal(expected, AppSettings.Patch(5))
         Assert.Equal(6, AppSettings.Patch(6))
         Assert.Equal(256, AppSettings.Patch(256))
-        Assert.Equal(expected, AppSettings.aea)
+        Assert.Equal(expected, AppSettings.HighestFilterChannel)
     End Sub
 
     <Theory>
@@ -62,7 +62,7 @@ Public Class SettingsTests
     <InlineData("OdSd", -5, True, 0)>
     <InlineData("follow", 42, False, 42)>
     Public Sub LoadBlockConfigReadsFixedDensityChannels(ByVal kind As String, ByVal value As Integer, ByVal enabled As Boolean, ByVal expected As Integer)
-        AppSettings.aea = 0
+        AppSettings.HighestFilterChannel = 0
         AppSettings.ChannelOverrides(4).Enabled = True
 
         ConfigLoader.LoadBlockConfig(BlockFile(256, kind, value))
@@ -70,7 +70,7 @@ Public Class SettingsTests
         Assert.Equal(enabled, AppSettings.ChannelOverrides(3).Enabled)
         Assert.Equal(expected, AppSettings.ChannelOverrides(3).Value)
         Assert.False(AppSettings.ChannelOverrides(4).Enabled)
-        Assert.Equal(If(enabled, 3, 0), AppSettings.aea)
+        Assert.Equal(If(enabled, 3, 0), AppSettings.HighestFilterChannel)
     End Sub
 
     <Theory>
@@ -137,7 +137,7 @@ Public Class SettingsTests
         For port As Integer = 0 To 9
             ConfigStore.SetPort(port, 90, 90, 90, 90, 90, 90)
         Next
-        ConfigStore.er()
+        ConfigStore.ApplyPortColours()
 
         ScreenSampler.UpdateScheduleState()
 

@@ -138,7 +138,7 @@ Module ConfigLoader
         FileClose(11)
         message = ":: valid OD & fixed filter file not found"
         Announcer.Report(message)
-        ' Only the flags are cleared; values already read into amn stay.
+        ' Only the flags are cleared; values already read into Value stay.
         For index = 1 To 256
             AppSettings.ChannelOverrides(index).Enabled = False
         Next index

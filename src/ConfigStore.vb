@@ -53,7 +53,7 @@ Module ConfigStore
         For wire = 0 To 9
             AppSettings.DmxValues(2 * wire + 1) = PortLevel(wire, HWConfig.Channel1(wire))
             AppSettings.DmxValues(2 * wire + 2) = PortLevel(wire, HWConfig.Channel2(wire))
-            DmxController.Buffers.Names(wire) = ";" + Chr(3) + vbCr + vbCr + Chr(AppSettings.DmxValues(2 * wire + 1)) + Chr(AppSettings.DmxValues(2 * wire + 2)) + Chr(231)
+            DmxController.Buffers.Frames(wire) = ";" + Chr(3) + vbCr + vbCr + Chr(AppSettings.DmxValues(2 * wire + 1)) + Chr(AppSettings.DmxValues(2 * wire + 2)) + Chr(231)
         Next wire
     End Sub
 

@@ -5,7 +5,7 @@ Imports VBA = Microsoft.VisualBasic.Compatibility
 Module DmxController
 
     Public Buffers As ScanBuffer
-    Public ReadValue As Integer
+    Public DeviceHandle As Integer
     Public DeviceCount As Integer
     Public ChannelLevels(6) As Integer
 
@@ -25,7 +25,7 @@ Module DmxController
             End If
 
             For i = 0 To 9
-                Buffers.Status(i) = 0
+                Buffers.DeviceHandles(i) = 0
                 Buffers.Connected(i) = False
                 Buffers.Labels(i) = StringTable.GetString(-178060141)
             Next i
@@ -36,7 +36,7 @@ Module DmxController
                 TextMessage = StringTable.GetString(-178042113) & Str(FtdiBridge.LastStatus)
                 Call Announcer.Report(TextMessage)
                 Call ActivationValidator.Invalidate()
-                ReadValue = 0
+                DeviceHandle = 0
                 Exit Sub
             End If
 
@@ -59,10 +59,10 @@ Module DmxController
 
             found = 0
             For i = 0 To (DeviceCount - 1)
-                ' FT_Open writes the handle into ReadValue, and Status keeps it for the later
-                ' calls on that device.
-                FtdiBridge.LastStatus = FtdiBridge.FT_Open(i, ReadValue)
-                Buffers.Status(i) = ReadValue
+                ' FT_Open writes the handle into DeviceHandle, and DeviceHandles keeps it for the
+                ' later calls on that device.
+                FtdiBridge.LastStatus = FtdiBridge.FT_Open(i, DeviceHandle)
+                Buffers.DeviceHandles(i) = DeviceHandle
 
                 If FtdiBridge.LastStatus = 0 Then
                     TextMessage = StringTable.GetString(-178042012) & Announcer.FormatValue(i + 1, 0) & StringTable.GetString(-178042025)
@@ -70,7 +70,7 @@ Module DmxController
                     ' IsActive must be set before ReadDeviceId, which returns its failure string
                     ' at once when the bridge is inactive.
                     FtdiBridge.IsActive = True
-                    FtdiBridge.LastMessage = ReadDeviceId(Buffers.Status(i))
+                    FtdiBridge.LastMessage = ReadDeviceId(Buffers.DeviceHandles(i))
                     ControlCalbeRix.txt_Status.Text = FtdiBridge.LastMessage
 
                     If FtdiBridge.LastMessage = StringTable.GetString(-178042037) Then
@@ -81,7 +81,7 @@ Module DmxController
 
                         ' Device reset and port reset are both attempted and reported, and a
                         ' failure of either does not stop the scan.
-                        FtdiBridge.LastStatus = FtdiBridge.FT_ResetDevice(Buffers.Status(i))
+                        FtdiBridge.LastStatus = FtdiBridge.FT_ResetDevice(Buffers.DeviceHandles(i))
                         If FtdiBridge.LastStatus = 0 Then
                             TextMessage = StringTable.GetString(-178041887) & Announcer.FormatValue(i + 1, 0) & StringTable.GetString(-178041906)
                             Call Announcer.Report(TextMessage)
@@ -93,7 +93,7 @@ Module DmxController
                         TextMessage = StringTable.GetString(-178041965) & Announcer.FormatValue(i + 1, 0)
                         Call Announcer.Report(TextMessage)
 
-                        FtdiBridge.LastStatus = FtdiBridge.FT_ResetPort(Buffers.Status(i))
+                        FtdiBridge.LastStatus = FtdiBridge.FT_ResetPort(Buffers.DeviceHandles(i))
                         If FtdiBridge.LastStatus = 0 Then
                             TextMessage = StringTable.GetString(-178031512) & Announcer.FormatValue(i + 1, 0) & StringTable.GetString(-178031539)
                             Call Announcer.Report(TextMessage)
@@ -183,12 +183,12 @@ Module DmxController
             FtdiBridge.WriteFrame(frame, handle)
             NativeMethods.Sleep(200)
 
-            FtdiBridge.LastStatus = FtdiBridge.FT_GetQueueStatus(handle, FtdiBridge.ResetStatus)
+            FtdiBridge.LastStatus = FtdiBridge.FT_GetQueueStatus(handle, FtdiBridge.RxQueueCount)
             ' The query is retried once after another pause. A second failure invalidates
             ' activation.
             If FtdiBridge.LastStatus <> 0 Then
                 NativeMethods.Sleep(200)
-                FtdiBridge.LastStatus = FtdiBridge.FT_GetQueueStatus(handle, FtdiBridge.ResetStatus)
+                FtdiBridge.LastStatus = FtdiBridge.FT_GetQueueStatus(handle, FtdiBridge.RxQueueCount)
                 If FtdiBridge.LastStatus <> 0 Then
                     TextMessage = StringTable.GetString(-178031128) & Str(FtdiBridge.LastStatus)
                     Call Announcer.Report(TextMessage)
@@ -199,9 +199,9 @@ Module DmxController
                 End If
             End If
 
-            ' ResetStatus holds the count of bytes waiting. Zero means the device sent nothing
+            ' RxQueueCount holds the count of bytes waiting. Zero means the device sent nothing
             ' back.
-            If FtdiBridge.ResetStatus = 0 Then
+            If FtdiBridge.RxQueueCount = 0 Then
                 TextMessage = StringTable.GetString(-178031213)
                 Call Announcer.Report(TextMessage)
                 Call ActivationValidator.Invalidate()
@@ -211,7 +211,7 @@ Module DmxController
 
             ' The reply must be exactly 9 bytes, the length read below, and the read must return
             ' all 9 with a zero status.
-            If FtdiBridge.ResetStatus <> 9 Then
+            If FtdiBridge.RxQueueCount <> 9 Then
                 TextMessage = StringTable.GetString(-178031045)
                 Call Announcer.Report(TextMessage)
                 Call ActivationValidator.Invalidate()
@@ -224,8 +224,8 @@ Module DmxController
             Dim rawBytes(8) As Byte
             Dim digits(7) As Byte
 
-            FtdiBridge.LastStatus = FtdiBridge.FT_Read(handle, rawBytes(0), 9, FtdiBridge.QueueCount)
-            If FtdiBridge.LastStatus = 0 And FtdiBridge.QueueCount = 9 Then
+            FtdiBridge.LastStatus = FtdiBridge.FT_Read(handle, rawBytes(0), 9, FtdiBridge.BytesRead)
+            If FtdiBridge.LastStatus = 0 And FtdiBridge.BytesRead = 9 Then
                 ' Bytes 7 down to 4 are split into nibbles, high nibble first, and bytes 0 to 3
                 ' and 8 are not used. Bytes &H12, &H34, &H56, &H78 give "12345678". A nibble of 10
                 ' to 15 prints as two characters, so &HAB gives "1011".
@@ -306,7 +306,7 @@ Module DmxController
                 Call Announcer.Report(TextMessage)
             End If
 
-            ' Channels are closed and IsActive cleared whatever ResetOnExit says, so a second call
+            ' Channels are closed and IsActive cleared whatever PWOFFonExit says, so a second call
             ' does nothing.
             FtdiBridge.CloseChannels()
             FtdiBridge.IsActive = False
@@ -326,7 +326,7 @@ Module DmxController
     ''' DeviceCount rely on.
     ''' </summary>
     Public Structure ScanBuffer
-        <VBFixedArray(9)> Dim Status() As Integer
+        <VBFixedArray(9)> Dim DeviceHandles() As Integer
         <VBFixedArray(9)> Dim Connected() As Boolean
         <VBFixedArray(9)> Dim Labels() As String
         <VBFixedArray(9)> Dim Slots() As Integer
@@ -337,11 +337,11 @@ Module DmxController
         <VBFixedArray(9)> Dim Steps() As Integer
         <VBFixedArray(9)> Dim Weights() As Integer
         <VBFixedArray(9)> Dim Groups() As Integer
-        <VBFixedArray(9)> Dim Names() As String
-        <VBFixedArray(9)> Dim Descriptions() As String
+        <VBFixedArray(9)> Dim Frames() As String
+        <VBFixedArray(9)> Dim SentFrames() As String
 
         Public Sub Initialize()
-            ReDim Status(9)
+            ReDim DeviceHandles(9)
             ReDim Connected(9)
             ReDim Labels(9)
             ReDim Slots(9)
@@ -352,8 +352,8 @@ Module DmxController
             ReDim Steps(9)
             ReDim Weights(9)
             ReDim Groups(9)
-            ReDim Names(9)
-            ReDim Descriptions(9)
+            ReDim Frames(9)
+            ReDim SentFrames(9)
         End Sub
     End Structure
 

@@ -77,8 +77,8 @@ Module FtdiBridge
     End Sub
 
     ''' <summary>
-    ''' Writes each of the ten slots 0 to 9 only when its frame in akd differs from the one recorded
-    ''' in ake, so unchanged frames cause no USB traffic.
+    ''' Writes each of the ten slots 0 to 9 only when its frame in Frames differs from the one
+    ''' recorded in SentFrames, so unchanged frames cause no USB traffic.
     ''' </summary>
     Sub ProbeChannels()
         Static busy As Boolean
@@ -91,15 +91,15 @@ Module FtdiBridge
             Dim written As Integer = 0
             Dim index As Integer = 0
             Do
-                If DmxController.Buffers.Names(index) <> DmxController.Buffers.Descriptions(index) Then
+                If DmxController.Buffers.Frames(index) <> DmxController.Buffers.SentFrames(index) Then
                     If DmxController.Buffers.Connected(index) = True Then
                         ' Up to three attempts; only the status is checked, never the byte count
                         ' returned in written.
-                        LastStatus = FT_Write(DmxController.Buffers.Status(index), DmxController.Buffers.Names(index), Len(DmxController.Buffers.Names(index)), written)
+                        LastStatus = FT_Write(DmxController.Buffers.DeviceHandles(index), DmxController.Buffers.Frames(index), Len(DmxController.Buffers.Frames(index)), written)
                         If LastStatus <> 0 Then
-                            LastStatus = FT_Write(DmxController.Buffers.Status(index), DmxController.Buffers.Names(index), Len(DmxController.Buffers.Names(index)), written)
+                            LastStatus = FT_Write(DmxController.Buffers.DeviceHandles(index), DmxController.Buffers.Frames(index), Len(DmxController.Buffers.Frames(index)), written)
                             If LastStatus <> 0 Then
-                                LastStatus = FT_Write(DmxController.Buffers.Status(index), DmxController.Buffers.Names(index), Len(DmxController.Buffers.Names(index)), written)
+                                LastStatus = FT_Write(DmxController.Buffers.DeviceHandles(index), DmxController.Buffers.Frames(index), Len(DmxController.Buffers.Frames(index)), written)
                                 If LastStatus <> 0 Then
                                     ' After the third failure the whole set is closed and
                                     ' rescanned. CloseChannels clears IsActive, so no cycle runs
@@ -109,8 +109,8 @@ Module FtdiBridge
                                     My.Forms.NoDeviceForm.Show()
                                     CloseChannels()
                                     DmxController.ScanDevices()
-                                    ' Leaving here skips the ake update below, so this slot still
-                                    ' counts as changed on the next pass.
+                                    ' Leaving here skips the SentFrames update below, so this slot
+                                    ' still counts as changed on the next pass.
                                     Exit Do
                                 End If
                             End If
@@ -118,9 +118,9 @@ Module FtdiBridge
                     End If
                 End If
 
-                ' Recorded even for slots with ajt False, so a frame skipped there is not sent
-                ' later unless akd changes again.
-                DmxController.Buffers.Descriptions(index) = DmxController.Buffers.Names(index)
+                ' Recorded even for slots with Connected False, so a frame skipped there is not
+                ' sent later unless Frames changes again.
+                DmxController.Buffers.SentFrames(index) = DmxController.Buffers.Frames(index)
                 index = index + 1
 
             Loop Until index > 9
@@ -145,7 +145,7 @@ Module FtdiBridge
         If busy = True Then Exit Sub
         busy = True
         Dim written As Integer = 0
-        LastStatus = FT_Write(DmxController.ReadValue, BuildConfigString(), Len(BuildConfigString()), written)
+        LastStatus = FT_Write(DmxController.DeviceHandle, BuildConfigString(), Len(BuildConfigString()), written)
         ' Only the first frame sent is logged, as space-separated unpadded hex; a frame starting
         ' with ";" and a carriage return logs " 3B D".
         Static firstFrame As Boolean = True
@@ -165,13 +165,13 @@ Module FtdiBridge
         ' form.
         If LastStatus = 0 Then
         Else
-            LastStatus = FT_Write(DmxController.ReadValue, BuildConfigString(), Len(BuildConfigString()), written)
+            LastStatus = FT_Write(DmxController.DeviceHandle, BuildConfigString(), Len(BuildConfigString()), written)
             If LastStatus = 0 Then
             Else
-                LastStatus = FT_Write(DmxController.ReadValue, BuildConfigString(), Len(BuildConfigString()), written)
+                LastStatus = FT_Write(DmxController.DeviceHandle, BuildConfigString(), Len(BuildConfigString()), written)
                 If LastStatus = 0 Then
                 Else
-                    Dim errorText As String = "#ad-f-" + DmxController.ReadValue.ToString + ";error " + Str(LastStatus)
+                    Dim errorText As String = "#ad-f-" + DmxController.DeviceHandle.ToString + ";error " + Str(LastStatus)
                     Announcer.Report(errorText)
                     CloseChannels()
                     DmxController.ScanDevices()
@@ -251,9 +251,9 @@ Module FtdiBridge
                 Dim index As Integer
                 For index = 0 To 9
                     If DmxController.Buffers.Connected(index) = True Then
-                        ' Only slots flagged in ajt are closed; the handles in ajs keep their
-                        ' values.
-                        LastStatus = FT_Close(DmxController.Buffers.Status(index))
+                        ' Only slots flagged in Connected are closed; the handles in DeviceHandles
+                        ' keep their values.
+                        LastStatus = FT_Close(DmxController.Buffers.DeviceHandles(index))
                         If LastStatus = 0 Then
                             Dim message As String = ";controller " + DmxController.Buffers.Labels(index) + ";no error"
                             Announcer.Report(message)
@@ -267,7 +267,7 @@ Module FtdiBridge
 
             Case 2
                 ' fastep
-                LastStatus = FT_Close(DmxController.ReadValue)
+                LastStatus = FT_Close(DmxController.DeviceHandle)
                 If LastStatus = 0 Then
                     Dim message As String = ";device number zero;no error"
                     Announcer.Report(message)
@@ -276,7 +276,7 @@ Module FtdiBridge
                     Announcer.Report(message)
                 End If
                 ' Cleared whether or not the close succeeded.
-                DmxController.ReadValue = 0
+                DmxController.DeviceHandle = 0
 
             Case 3
                 ' usb
@@ -297,9 +297,9 @@ Module FtdiBridge
 #Region "defaults"
 
     ''' <summary>
-    ''' Builds the single dye frame: ";", a count byte of aeb + 1, two carriage returns, one byte
-    ''' per channel 1 to aeb, then Chr(231). With aeb = 20 the count byte is 21 and the frame is 25
-    ''' characters.
+    ''' Builds the single dye frame: ";", a count byte of ChannelCount + 1, two carriage returns,
+    ''' one byte per channel 1 to ChannelCount, then Chr(231). With ChannelCount = 20 the count byte
+    ''' is 21 and the frame is 25 characters.
     ''' </summary>
     Function BuildConfigString() As String
         Try
@@ -314,7 +314,7 @@ Module FtdiBridge
             Dim levels() As Integer = AppSettings.DmxValues.Clone()
             For index = 1 To AppSettings.ChannelCount
                 ' Fixed-density channels, flagged by LoadBlockConfig, take their value clamped to
-                ' 0 to 255; the others copy the channel named in ady.
+                ' 0 to 255; the others copy the channel named in Patch.
                 If AppSettings.ChannelOverrides(index).Enabled = True Then
                     AppSettings.DmxValues(index) = AppSettings.ChannelOverrides(index).Value
                 Else
@@ -354,11 +354,11 @@ Module FtdiBridge
 
     Public ReadStatus As Integer
     Public WriteStatus As Integer
-    Public ResetStatus As Integer
+    Public RxQueueCount As Integer
 
     Public LastStatus As Integer
 
-    Public QueueCount As Integer
+    Public BytesRead As Integer
 
     Public LastMessage As String
 

@@ -16,7 +16,7 @@ Friend Class HardwareConfigForm
     Private Sub HardwareConfigForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         ' Places the panel flush against the main form's right edge; width and height are ignored
-        ' because only X and Y are specified. HardwareConfigButton.Top is multiplied by 15 to
+        ' because only X and Y are specified. lblHwConfig.Top is multiplied by 15 to
         ' treat its pixel offset as twips. For example, Left=100, Width=400, Top=50 and button
         ' Top=120 give X=500 and, at 15 twips per pixel, Y=50+120=170.
         Me.SetBounds(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(My.Forms.MainForm.Left) + VB6.PixelsToTwipsX(My.Forms.MainForm.Width)), VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(My.Forms.MainForm.Top) + My.Forms.MainForm.lblHwConfig.Top * 15), 0, 0, Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Y)

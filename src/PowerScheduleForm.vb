@@ -253,7 +253,7 @@ Friend NotInheritable Class PowerScheduleForm
 
     End Sub
     Private Sub PowerScheduleForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' Places the panel against the right edge of MainForm. The toolbar Top is
+        ' Places the panel against the right edge of MainForm. lblPower.Top is
         ' multiplied by 15, taken as twips per pixel, before the sum is converted back to pixels.
         Me.SetBounds(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(MainForm.Left) + VB6.PixelsToTwipsX(MainForm.Width)), VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(MainForm.Top) + MainForm.lblPower.Top * 15), 0, 0, System.Windows.Forms.BoundsSpecified.Location)
 

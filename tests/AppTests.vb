@@ -100,7 +100,7 @@ Public Class AppTests
     <Fact>
     Public Sub GoResetsThePreviousModeBeforeStartingTheNewOne()
         TestEnv.Reset(2)
-        DmxController.ReadValue = TestEnv.OpenDevice(0)
+        DmxController.DeviceHandle = TestEnv.OpenDevice(0)
         FtdiBridge.IsActive = True
         For i As Integer = 1 To 20
             AppSettings.DmxValues(i) = 50
@@ -124,7 +124,7 @@ Public Class AppTests
 
         Assert.Contains("FT_Open 0 -> handle 1", TestEnv.NewLog())
         Assert.Equal("20260001", DmxController.Buffers.Labels(0))
-        Assert.Equal(1, DmxController.ReadValue)
+        Assert.Equal(1, DmxController.DeviceHandle)
     End Sub
 
     ' ---- job 11: activation ----

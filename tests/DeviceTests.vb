@@ -31,7 +31,7 @@ Public Class DeviceTests
                                                Assert.Equal(NoController, DmxController.Buffers.Labels(i))
                                            End Sub)
         Assert.True(FtdiBridge.IsActive)
-        Assert.Equal(3, DmxController.ReadValue)
+        Assert.Equal(3, DmxController.DeviceHandle)
         Assert.Equal("20260003", My.MyProject.Forms.ControlCalbeRix.txt_Status.Text)
         Assert.True(IO.File.Exists(file))
         Assert.False(ActivationValidator.awj)

@@ -17,7 +17,7 @@ Public Class OutputTests
     <Fact>
     Public Sub RunCycleInModeTwoSendsTheSingleDyeFrameToTheController()
         TestEnv.Reset(2)
-        DmxController.ReadValue = TestEnv.OpenDevice(0)
+        DmxController.DeviceHandle = TestEnv.OpenDevice(0)
         FtdiBridge.IsActive = True
         Dim levels As Integer() = Enumerable.Range(1, 20).Select(Function(i) i * 10).ToArray()
         For i As Integer = 1 To 20
@@ -70,7 +70,7 @@ Public Class OutputTests
     <InlineData(False, False)>
     Public Sub RunCycleSendsNothingWhilePausedOrInactive(ByVal paused As Boolean, ByVal active As Boolean)
         TestEnv.Reset(2)
-        DmxController.ReadValue = TestEnv.OpenDevice(0)
+        DmxController.DeviceHandle = TestEnv.OpenDevice(0)
         AppSettings.IsPaused = paused
         FtdiBridge.IsActive = active
         AppSettings.DmxValues(1) = 99
@@ -87,7 +87,7 @@ Public Class OutputTests
         TestEnv.Reset(1)
         TestEnv.SetEnv("DEVICE_STUB_FTDI", "2")
         For slot As Integer = 0 To 1
-            DmxController.Buffers.Status(slot) = TestEnv.OpenDevice(slot)
+            DmxController.Buffers.DeviceHandles(slot) = TestEnv.OpenDevice(slot)
             DmxController.Buffers.Connected(slot) = True
         Next
         FtdiBridge.IsActive = True
@@ -113,9 +113,9 @@ Public Class OutputTests
     <Fact>
     Public Sub ProbeChannelsClosesAndRescansAfterThreeFailedWrites()
         TestEnv.Reset(1)
-        DmxController.Buffers.Status(0) = TestEnv.OpenDevice(0)
+        DmxController.Buffers.DeviceHandles(0) = TestEnv.OpenDevice(0)
         DmxController.Buffers.Connected(0) = True
-        DmxController.Buffers.Names(0) = TestEnv.Frame(5)
+        DmxController.Buffers.Frames(0) = TestEnv.Frame(5)
         FtdiBridge.IsActive = True
         TestEnv.SetEnv("DEVICE_STUB_FAIL_WRITES", "1")
 
@@ -127,7 +127,7 @@ Public Class OutputTests
         Assert.Equal(3, log.Take(closed).Count(Function(l) l.StartsWith("FT_Write handle 1: write failed")))
         Assert.Contains("FT_Open 0 -> handle 1", log.Skip(closed))
         Assert.True(My.MyProject.Forms.NoDeviceForm.Visible)
-        Assert.Null(DmxController.Buffers.Descriptions(0))
+        Assert.Null(DmxController.Buffers.SentFrames(0))
     End Sub
 
     <Fact>
@@ -149,14 +149,14 @@ Public Class OutputTests
     <Fact>
     Public Sub ProbeChannelsWritesAgainAfterAnError()
         TestEnv.Reset(1)
-        DmxController.Buffers.Status(0) = TestEnv.OpenDevice(0)
+        DmxController.Buffers.DeviceHandles(0) = TestEnv.OpenDevice(0)
         DmxController.Buffers.Connected(0) = True
-        Dim names As String() = DmxController.Buffers.Names
-        DmxController.Buffers.Names = Nothing
+        Dim frames As String() = DmxController.Buffers.Frames
+        DmxController.Buffers.Frames = Nothing
         FtdiBridge.ProbeChannels()
 
-        DmxController.Buffers.Names = names
-        names(0) = TestEnv.Frame(5)
+        DmxController.Buffers.Frames = frames
+        frames(0) = TestEnv.Frame(5)
         FtdiBridge.ProbeChannels()
 
         Assert.Equal({TestEnv.WriteLog(1, TestEnv.Frame(5))}, TestEnv.NewWrites())
@@ -187,8 +187,8 @@ Public Class OutputTests
         TestEnv.Reset(mode)
         AppSettings.PWOFFonExit = False
         Dim handle As Integer = TestEnv.OpenDevice(0)
-        DmxController.ReadValue = handle
-        DmxController.Buffers.Status(0) = handle
+        DmxController.DeviceHandle = handle
+        DmxController.Buffers.DeviceHandles(0) = handle
         DmxController.Buffers.Connected(0) = (mode = 1)
         Dim port As Control = TestEnv.Ctl(Of Control)(My.MyProject.Forms.MainForm, "pictureBox1")
         port.BackColor = Color.Red
@@ -200,7 +200,7 @@ Public Class OutputTests
         Dim log As String() = TestEnv.NewLog()
         If expected = "" Then Assert.Empty(log) Else Assert.Equal({expected}, log)
         Assert.Equal(If(clearsDisplay, Color.Black, Color.Red).ToArgb(), port.BackColor.ToArgb())
-        If mode = 2 Then Assert.Equal(0, DmxController.ReadValue)
+        If mode = 2 Then Assert.Equal(0, DmxController.DeviceHandle)
     End Sub
 
     <Fact>
@@ -318,7 +318,7 @@ Public Class OutputTests
         Next
         Dim expected As String()
         If mode = 2 Then
-            DmxController.ReadValue = TestEnv.OpenDevice(0)
+            DmxController.DeviceHandle = TestEnv.OpenDevice(0)
             expected = {TestEnv.WriteLog(1, TestEnv.Frame(Zeros(20))), "FT_Close handle 1"}
         Else
             DmxDriver.PushChannelValues()
@@ -336,7 +336,7 @@ Public Class OutputTests
     <Fact>
     Public Sub ResetChannelsWithoutOffOnExitOnlyCloses()
         TestEnv.Reset(2)
-        DmxController.ReadValue = TestEnv.OpenDevice(0)
+        DmxController.DeviceHandle = TestEnv.OpenDevice(0)
         FtdiBridge.IsActive = True
         AppSettings.PWOFFonExit = False
         AppSettings.DmxValues(1) = 50

@@ -76,7 +76,7 @@ Public Class PanelTests
     <Fact>
     Public Sub WireComboStoresItsChannelAndRunsTheCycle()
         TestEnv.Reset(2)
-        DmxController.ReadValue = TestEnv.OpenDevice(0)
+        DmxController.DeviceHandle = TestEnv.OpenDevice(0)
         FtdiBridge.IsActive = True
         Dim panel As HardwareConfigForm = My.MyProject.Forms.HardwareConfigForm
         panel.Wire3Channel2Combo.SelectedIndex = 1

@@ -129,7 +129,7 @@ Public Class SettingsTests
     <InlineData(True)>
     Public Sub OutsideTheLightsOnHoursTheOutputsGoToZero(ByVal alwaysOn As Boolean)
         TestEnv.Reset(2)
-        DmxController.ReadValue = TestEnv.OpenDevice(0)
+        DmxController.DeviceHandle = TestEnv.OpenDevice(0)
         FtdiBridge.IsActive = True
         AppSettings.PWAlwaysON = alwaysOn
         AppSettings.LightsOnAfter = (Now.Hour + 1) Mod 24

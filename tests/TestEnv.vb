@@ -143,7 +143,7 @@ Friend Module TestEnv
         ConfigStore.MyPalette = 0
         DmxController.Buffers = New DmxController.ScanBuffer()
         DmxController.Buffers.Initialize()
-        DmxController.ReadValue = 0
+        DmxController.DeviceHandle = 0
         ActivationValidator.awj = False
         MarkLog()
     End Sub

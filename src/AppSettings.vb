@@ -29,7 +29,7 @@ Module AppSettings
     Public IsPaused As Boolean
     Public IsClosing As Boolean
     Public HardwareConfigVisible As Boolean
-    Public pnlPowerScheduler As Boolean
+    Public PowerScheduleVisible As Boolean
     Public LastPath As String = My.Application.Info.DirectoryPath
 
     Public PWAlwaysON As Boolean
@@ -45,9 +45,9 @@ Module AppSettings
     Public LightsOnAfter As Integer
     Public LightsOffAfter As Integer
 
-    ''' <summary>Scene monitor levels: (level 1-6, stage 1-3, stage 1-3).</summary>
-    Public data_1(6, 3, 3) As Integer
-    Public data_2(6, 3, 3) As Integer
+    ''' <summary>Scene monitor levels of the colour and grey bars: (level 1-6, stage 1-3, stage 1-3).</summary>
+    Public ColorLevels(6, 3, 3) As Integer
+    Public GrayLevels(6, 3, 3) As Integer
     Public rawCount As Integer
     Public mixCountColor As Integer
     Public mixCountWhite As Integer

@@ -6,25 +6,25 @@ Friend NotInheritable Class IntensityForm
     ''' <summary>
     ''' When True, RefreshBars returns at once, so bars, labels and tooltips keep their last values.
     ''' </summary>
-    Dim IsVisible As Boolean
+    Dim BarsHidden As Boolean
 
     Public Sub RefreshBars()
 
         ' This early exit also skips the percentage written back to
         ' AppSettings.mixCountPercentColor.
-        If IsVisible = True Then Exit Sub
+        If BarsHidden = True Then Exit Sub
         'Set Bar Heights
 
         If AppSettings.mixCountColor > 0 Then
             ' The first stage reads index (level, 1, 1), Stage1 reads (level, 2, 2) and Stage2
             ' reads (level, 3, 3). Heights are used as given, so a value above 108 puts Top below
             ' zero.
-            ColorBar1.Height = AppSettings.data_1(1, 1, 1)
-            ColorBar2.Height = AppSettings.data_1(2, 1, 1)
-            ColorBar3.Height = AppSettings.data_1(3, 1, 1)
-            ColorBar4.Height = AppSettings.data_1(4, 1, 1)
-            ColorBar5.Height = AppSettings.data_1(5, 1, 1)
-            ColorBar6.Height = AppSettings.data_1(6, 1, 1)
+            ColorBar1.Height = AppSettings.ColorLevels(1, 1, 1)
+            ColorBar2.Height = AppSettings.ColorLevels(2, 1, 1)
+            ColorBar3.Height = AppSettings.ColorLevels(3, 1, 1)
+            ColorBar4.Height = AppSettings.ColorLevels(4, 1, 1)
+            ColorBar5.Height = AppSettings.ColorLevels(5, 1, 1)
+            ColorBar6.Height = AppSettings.ColorLevels(6, 1, 1)
         Else
             ' With no colour mix counted, bars drop to zero instead of keeping stale heights.
             ColorBar1.Height = 0
@@ -48,12 +48,12 @@ Friend NotInheritable Class IntensityForm
         ' Grey meters are gated by the white count, not the colour count, so one group can be
         ' empty while the other shows.
         If AppSettings.mixCountWhite > 0 Then
-            GrayBar1.Height = AppSettings.data_2(1, 1, 1)
-            GrayBar2.Height = AppSettings.data_2(2, 1, 1)
-            GrayBar3.Height = AppSettings.data_2(3, 1, 1)
-            GrayBar4.Height = AppSettings.data_2(4, 1, 1)
-            GrayBar5.Height = AppSettings.data_2(5, 1, 1)
-            GrayBar6.Height = AppSettings.data_2(6, 1, 1)
+            GrayBar1.Height = AppSettings.GrayLevels(1, 1, 1)
+            GrayBar2.Height = AppSettings.GrayLevels(2, 1, 1)
+            GrayBar3.Height = AppSettings.GrayLevels(3, 1, 1)
+            GrayBar4.Height = AppSettings.GrayLevels(4, 1, 1)
+            GrayBar5.Height = AppSettings.GrayLevels(5, 1, 1)
+            GrayBar6.Height = AppSettings.GrayLevels(6, 1, 1)
         Else
             GrayBar1.Height = 0
             GrayBar2.Height = 0
@@ -72,13 +72,13 @@ Friend NotInheritable Class IntensityForm
         GrayBar6.Top = 108 - GrayBar6.Height
 
         If AppSettings.mixCountColor > 0 Then
-            ' Stage1 uses the second slot of both trailing indexes of data_1.
-            Stage1ColorBar1.Height = AppSettings.data_1(1, 2, 2)
-            Stage1ColorBar2.Height = AppSettings.data_1(2, 2, 2)
-            Stage1ColorBar3.Height = AppSettings.data_1(3, 2, 2)
-            Stage1ColorBar4.Height = AppSettings.data_1(4, 2, 2)
-            Stage1ColorBar5.Height = AppSettings.data_1(5, 2, 2)
-            Stage1ColorBar6.Height = AppSettings.data_1(6, 2, 2)
+            ' Stage1 uses the second slot of both trailing indexes of ColorLevels.
+            Stage1ColorBar1.Height = AppSettings.ColorLevels(1, 2, 2)
+            Stage1ColorBar2.Height = AppSettings.ColorLevels(2, 2, 2)
+            Stage1ColorBar3.Height = AppSettings.ColorLevels(3, 2, 2)
+            Stage1ColorBar4.Height = AppSettings.ColorLevels(4, 2, 2)
+            Stage1ColorBar5.Height = AppSettings.ColorLevels(5, 2, 2)
+            Stage1ColorBar6.Height = AppSettings.ColorLevels(6, 2, 2)
         Else
             Stage1ColorBar1.Height = 0
             Stage1ColorBar2.Height = 0
@@ -97,13 +97,13 @@ Friend NotInheritable Class IntensityForm
         Stage1ColorBar6.Top = 108 - Stage1ColorBar6.Height
 
         If AppSettings.mixCountWhite > 0 Then
-            ' Stage1 uses the second slot of both trailing indexes of data_2.
-            Stage1GrayBar1.Height = AppSettings.data_2(1, 2, 2)
-            Stage1GrayBar2.Height = AppSettings.data_2(2, 2, 2)
-            Stage1GrayBar3.Height = AppSettings.data_2(3, 2, 2)
-            Stage1GrayBar4.Height = AppSettings.data_2(4, 2, 2)
-            Stage1GrayBar5.Height = AppSettings.data_2(5, 2, 2)
-            Stage1GrayBar6.Height = AppSettings.data_2(6, 2, 2)
+            ' Stage1 uses the second slot of both trailing indexes of GrayLevels.
+            Stage1GrayBar1.Height = AppSettings.GrayLevels(1, 2, 2)
+            Stage1GrayBar2.Height = AppSettings.GrayLevels(2, 2, 2)
+            Stage1GrayBar3.Height = AppSettings.GrayLevels(3, 2, 2)
+            Stage1GrayBar4.Height = AppSettings.GrayLevels(4, 2, 2)
+            Stage1GrayBar5.Height = AppSettings.GrayLevels(5, 2, 2)
+            Stage1GrayBar6.Height = AppSettings.GrayLevels(6, 2, 2)
         Else
             Stage1GrayBar1.Height = 0
             Stage1GrayBar2.Height = 0
@@ -122,13 +122,13 @@ Friend NotInheritable Class IntensityForm
         Stage1GrayBar6.Top = 108 - Stage1GrayBar6.Height
 
         If AppSettings.mixCountColor > 0 Then
-            ' Stage2 uses the third slot of both trailing indexes of data_1.
-            Stage2ColorBar1.Height = AppSettings.data_1(1, 3, 3)
-            Stage2ColorBar2.Height = AppSettings.data_1(2, 3, 3)
-            Stage2ColorBar3.Height = AppSettings.data_1(3, 3, 3)
-            Stage2ColorBar4.Height = AppSettings.data_1(4, 3, 3)
-            Stage2ColorBar5.Height = AppSettings.data_1(5, 3, 3)
-            Stage2ColorBar6.Height = AppSettings.data_1(6, 3, 3)
+            ' Stage2 uses the third slot of both trailing indexes of ColorLevels.
+            Stage2ColorBar1.Height = AppSettings.ColorLevels(1, 3, 3)
+            Stage2ColorBar2.Height = AppSettings.ColorLevels(2, 3, 3)
+            Stage2ColorBar3.Height = AppSettings.ColorLevels(3, 3, 3)
+            Stage2ColorBar4.Height = AppSettings.ColorLevels(4, 3, 3)
+            Stage2ColorBar5.Height = AppSettings.ColorLevels(5, 3, 3)
+            Stage2ColorBar6.Height = AppSettings.ColorLevels(6, 3, 3)
         Else
             Stage2ColorBar1.Height = 0
             Stage2ColorBar2.Height = 0
@@ -147,13 +147,13 @@ Friend NotInheritable Class IntensityForm
         Stage2ColorBar6.Top = 108 - Stage2ColorBar6.Height
 
         If AppSettings.mixCountWhite > 0 Then
-            ' Stage2 uses the third slot of both trailing indexes of data_2.
-            Stage2GrayBar1.Height = AppSettings.data_2(1, 3, 3)
-            Stage2GrayBar2.Height = AppSettings.data_2(2, 3, 3)
-            Stage2GrayBar3.Height = AppSettings.data_2(3, 3, 3)
-            Stage2GrayBar4.Height = AppSettings.data_2(4, 3, 3)
-            Stage2GrayBar5.Height = AppSettings.data_2(5, 3, 3)
-            Stage2GrayBar6.Height = AppSettings.data_2(6, 3, 3)
+            ' Stage2 uses the third slot of both trailing indexes of GrayLevels.
+            Stage2GrayBar1.Height = AppSettings.GrayLevels(1, 3, 3)
+            Stage2GrayBar2.Height = AppSettings.GrayLevels(2, 3, 3)
+            Stage2GrayBar3.Height = AppSettings.GrayLevels(3, 3, 3)
+            Stage2GrayBar4.Height = AppSettings.GrayLevels(4, 3, 3)
+            Stage2GrayBar5.Height = AppSettings.GrayLevels(5, 3, 3)
+            Stage2GrayBar6.Height = AppSettings.GrayLevels(6, 3, 3)
         Else
             Stage2GrayBar1.Height = 0
             Stage2GrayBar2.Height = 0
@@ -237,11 +237,11 @@ Friend NotInheritable Class IntensityForm
     ''' The caption names the action the next click takes.
     ''' </summary>
     Private Sub ToggleButton_Click(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToggleButton.Click
-        If IsVisible = True Then
-            IsVisible = False
+        If BarsHidden = True Then
+            BarsHidden = False
             ToggleButton.Text = "Hide Bars"
         Else
-            IsVisible = True
+            BarsHidden = True
             ToggleButton.Text = "Show Bars"
         End If
     End Sub

@@ -85,7 +85,7 @@ Partial Class MainForm
     End Sub
 
     Private Sub lblPower_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblPower.Click
-        AppSettings.pnlPowerScheduler = True
+        AppSettings.PowerScheduleVisible = True
         My.Forms.PowerScheduleForm.Show()
     End Sub
 

@@ -326,7 +326,7 @@ Partial Class PowerScheduleForm
         Me.PowerSchemeGroup.ResumeLayout(False)
         Me.ResumeLayout(False)
 
-        Me.initialized = False
+        Me.initializing = False
     End Sub
     Public WithEvents OffOnScreensaverCheck As System.Windows.Forms.CheckBox
 End Class

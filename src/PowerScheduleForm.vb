@@ -14,12 +14,12 @@ Friend NotInheritable Class PowerScheduleForm
     ''' Starts True and is cleared as the last step of InitializeComponent. While it is True, every
     ''' handler exits, so the designer's Checked defaults are not saved or announced.
     ''' </summary>
-    Private initialized As Boolean = True
+    Private initializing As Boolean = True
 
     Private Sub PowerScheduleForm_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The panel-open flag is cleared on close as well as on hide, so it is false whichever way
         ' the panel goes away.
-        AppSettings.pnlPowerScheduler = False
+        AppSettings.PowerScheduleVisible = False
     End Sub
 
     ''' <summary>
@@ -27,7 +27,7 @@ Friend NotInheritable Class PowerScheduleForm
     ''' kept and can be shown again.
     ''' </summary>
     Private Sub HideForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseLabel.Click
-        AppSettings.pnlPowerScheduler = False
+        AppSettings.PowerScheduleVisible = False
         Me.Hide()
     End Sub
 
@@ -53,7 +53,7 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub OffOnSuspendCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnSuspendCheck.CheckStateChanged
         Dim CLSE As String
 
-        If Me.initialized = True Then Exit Sub
+        If Me.initializing = True Then Exit Sub
 
         If OffOnSuspendCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonSuspend = True
@@ -71,7 +71,7 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub OffOnLogoffCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnLogoffCheck.CheckStateChanged
         Dim CLSE As String
 
-        If Me.initialized = True Then Exit Sub
+        If Me.initializing = True Then Exit Sub
         If OffOnLogoffCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonLogoff = True
             ' Key names are not uniform across handlers, for example "chkOFFonSuspend" next to
@@ -90,7 +90,7 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub OffOnExitCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnExitCheck.CheckStateChanged
         Dim CLSE As String
 
-        If Me.initialized = True Then Exit Sub
+        If Me.initializing = True Then Exit Sub
 
         If OffOnExitCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonExit = True
@@ -107,7 +107,7 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub OffOnShutdownCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnShutdownCheck.CheckStateChanged
         Dim CLSE As String
 
-        If Me.initialized = True Then Exit Sub
+        If Me.initializing = True Then Exit Sub
 
         If OffOnShutdownCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonShutdown = True
@@ -124,7 +124,7 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub AlwaysOnCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AlwaysOnCheck.CheckStateChanged
         Dim CLSE As String
 
-        If Me.initialized = True Then Exit Sub
+        If Me.initializing = True Then Exit Sub
 
         If AlwaysOnCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
 
@@ -159,7 +159,7 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub OffOnSwitchUserCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnSwitchUserCheck.CheckStateChanged
         Dim CLSE As String
 
-        If Me.initialized = True Then Exit Sub
+        If Me.initializing = True Then Exit Sub
 
         If OffOnSwitchUserCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonSwitchUser = True
@@ -177,7 +177,7 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub CloseUsbOnSwitchUserCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CloseUsbOnSwitchUserCheck.CheckStateChanged
         Dim CLSE As String
 
-        If Me.initialized = True Then Exit Sub
+        If Me.initializing = True Then Exit Sub
 
         If CloseUsbOnSwitchUserCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWCloseUSBonSwitchUser = True
@@ -199,7 +199,7 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub OnAfterCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OnAfterCombo.SelectedIndexChanged
         Dim CLSE As String
 
-        If Me.initialized = True Then Exit Sub
+        If Me.initializing = True Then Exit Sub
 
         AppSettings.ONafter = OnAfterCombo.Text
         ' A colon in position 2 marks a one-digit hour, as in "7:00". Otherwise the first two
@@ -229,7 +229,7 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub OffAfterCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffAfterCombo.SelectedIndexChanged
         Dim CLSE As String
 
-        If Me.initialized = True Then Exit Sub
+        If Me.initializing = True Then Exit Sub
 
         AppSettings.OFFafter = OffAfterCombo.Text
 
@@ -257,7 +257,7 @@ Friend NotInheritable Class PowerScheduleForm
         ' multiplied by 15, taken as twips per pixel, before the sum is converted back to pixels.
         Me.SetBounds(VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(MainForm.Left) + VB6.PixelsToTwipsX(MainForm.Width)), VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(MainForm.Top) + MainForm.lblPower.Top * 15), 0, 0, System.Windows.Forms.BoundsSpecified.Location)
 
-        ' By now initialized is False. A state that differs from its designer default, which is
+        ' By now initializing is False. A state that differs from its designer default, which is
         ' checked, raises CheckStateChanged, and that handler saves the value and shows its
         ' message.
         If AppSettings.PWAlwaysON Then
@@ -324,7 +324,7 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub OffOnScreensaverCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnScreensaverCheck.CheckedChanged
         Dim CLSE As String
 
-        If Me.initialized = True Then Exit Sub
+        If Me.initializing = True Then Exit Sub
 
         If OffOnScreensaverCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonScreenSaver = True

@@ -111,7 +111,7 @@ Public Class PanelTests
     <Fact>
     Public Sub ConfigAsrTogglesTheDockedSceneMonitor()
         AppSettings.mixCountColor = 1
-        AppSettings.data_1(1, 1, 1) = 30
+        AppSettings.ColorLevels(1, 1, 1) = 30
         Dim monitor As IntensityForm = My.MyProject.Forms.IntensityForm
 
         TestEnv.Handler(My.MyProject.Forms.HardwareConfigForm, "ConfigAsrLabel_Click")
@@ -136,7 +136,7 @@ Public Class PanelTests
 
         Dim panel As PowerScheduleForm = My.MyProject.Forms.PowerScheduleForm
         Assert.True(panel.Visible)
-        Assert.True(AppSettings.pnlPowerScheduler)
+        Assert.True(AppSettings.PowerScheduleVisible)
         Assert.Equal(CheckState.Unchecked, panel.OffOnExitCheck.CheckState)
         Assert.Equal(CheckState.Checked, panel.AlwaysOnCheck.CheckState)
         Assert.False(panel.OnAfterCombo.Enabled)
@@ -144,7 +144,7 @@ Public Class PanelTests
 
         TestEnv.Handler(panel, "HideForm")
         Assert.False(panel.Visible)
-        Assert.False(AppSettings.pnlPowerScheduler)
+        Assert.False(AppSettings.PowerScheduleVisible)
     End Sub
 
     ''' <summary>Each box saves "0"/"1" under its key and sets its flag; loading the state reads the same key back.</summary>
@@ -210,11 +210,11 @@ Public Class PanelTests
     <InlineData(7, 2, 9, "7 <-> 77% ", "2 <-> 23% ")>
     <InlineData(0, 0, 0, "0 <-> 0% ", "0 <-> 100% ")>
     Public Sub RefreshBarsShowsTheLevelsAndCounts(ByVal colours As Integer, ByVal whites As Integer, ByVal raw As Integer, ByVal colourText As String, ByVal whiteText As String)
-        AppSettings.data_1(1, 1, 1) = 40
-        AppSettings.data_1(6, 2, 2) = 30
-        AppSettings.data_1(3, 3, 3) = 108
-        AppSettings.data_2(2, 1, 1) = 25
-        AppSettings.data_2(4, 3, 3) = 8
+        AppSettings.ColorLevels(1, 1, 1) = 40
+        AppSettings.ColorLevels(6, 2, 2) = 30
+        AppSettings.ColorLevels(3, 3, 3) = 108
+        AppSettings.GrayLevels(2, 1, 1) = 25
+        AppSettings.GrayLevels(4, 3, 3) = 8
         AppSettings.mixCountColor = colours
         AppSettings.mixCountWhite = whites
         AppSettings.rawCount = raw
@@ -235,12 +235,12 @@ Public Class PanelTests
     <Fact>
     Public Sub HideBarsFreezesTheMonitorAndShowBarsResumes()
         AppSettings.mixCountColor = 1
-        AppSettings.data_1(1, 1, 1) = 40
+        AppSettings.ColorLevels(1, 1, 1) = 40
         Dim monitor As New IntensityForm()
         monitor.RefreshBars()
 
         TestEnv.Handler(monitor, "ToggleButton_Click")
-        AppSettings.data_1(1, 1, 1) = 10
+        AppSettings.ColorLevels(1, 1, 1) = 10
         monitor.RefreshBars()
         Assert.Equal("Show Bars", monitor.ToggleButton.Text)
         Assert.Equal(40, monitor.ColorBar1.Height)

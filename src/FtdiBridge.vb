@@ -127,7 +127,7 @@ Module FtdiBridge
             busy = False
 
         Catch ex As Exception
-            Dim message As String = "#ad-f-" + ex.Message.ToString
+            Dim message As String = "#ad-f-" + ex.Message
             Announcer.Report(message)
             busy = False
         End Try
@@ -153,7 +153,7 @@ Module FtdiBridge
             Dim remaining As String = BuildConfigString()
             Dim hexText As String = String.Empty
             Do While remaining.Length > 0
-                Dim hexByte As String = Hex(Asc(remaining.Substring(0, 1).ToString))
+                Dim hexByte As String = Hex(Asc(remaining.Substring(0, 1)))
                 remaining = remaining.Substring(1, remaining.Length - 1)
                 hexText = hexText + " " + hexByte
             Loop
@@ -231,7 +231,7 @@ Module FtdiBridge
             busy = False
 
         Catch ex As Exception
-            Dim message As String = "#ad-f-" + ex.Message.ToString
+            Dim message As String = "#ad-f-" + ex.Message
             Announcer.Report(message)
             busy = False
         End Try
@@ -338,7 +338,7 @@ Module FtdiBridge
             Next
             My.Forms.MonitorForm.txt_Channels.Text = display
         Catch ex As Exception
-            Dim message As String = "#ad-f-lm-" + ex.Message.ToString
+            Dim message As String = "#ad-f-lm-" + ex.Message
             Announcer.Report(message)
             ' On any failure the frame is an empty string, and callers send that as is.
             BuildConfigString = String.Empty

@@ -43,7 +43,7 @@ Friend Class HardwareConfigForm
 
         ' Persists the preset under "Style" before the colours are generated, so the stored value
         ' is the palette number and not the colours.
-        SaveSetting((My.Application.Info.Title), "Settings", "Style", CStr(ConfigStore.MyPalette))
+        SaveSetting(My.Application.Info.Title, "Settings", "Style", CStr(ConfigStore.MyPalette))
 
         ClearLabel.BackColor = System.Drawing.ColorTranslator.FromOle(&HFFFF)
 
@@ -83,7 +83,7 @@ Friend Class HardwareConfigForm
         ' Rebuilds the port text before the cleared palette is persisted and the label turns grey
         ' (&H808080).
         ConfigStore.RefreshPortTexts()
-        SaveSetting((My.Application.Info.Title), "Settings", "Style", CStr(ConfigStore.MyPalette))
+        SaveSetting(My.Application.Info.Title, "Settings", "Style", CStr(ConfigStore.MyPalette))
         ClearLabel.BackColor = System.Drawing.ColorTranslator.FromOle(&H808080)
     End Sub
 
@@ -102,20 +102,15 @@ Friend Class HardwareConfigForm
 
     Private Sub ProfilesHeaderLabel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles ProfilesHeaderLabel.MouseDown
         ' MouseButtons flags sit above bit 20, so integer division maps Left (&H100000) to 1 and
-        ' Right (&H200000) to 2. Likewise Shift (&H10000) becomes 1, Control 2 and Alt 4. Only a
-        ' plain left press starts a drag.
+        ' Right (&H200000) to 2. Only a left press starts a drag.
         Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If Button = 1 Then
             ' Releasing the mouse capture the label took on MouseDown, then sending message 161
             ' (WM_NCLBUTTONDOWN) with hit-test 2 (HTCAPTION), makes Windows run its own
             ' caption-drag loop. This is the only way this borderless form can be moved. Capture
             ' must be released first, or the drag loop never starts.
             NativeMethods.ReleaseCapture()
-            Dim lParam As IntPtr = IntPtr.Zero
-            NativeMethods.SendMessage(Me.Handle.ToInt32(), 161, 2, lParam)
+            NativeMethods.SendMessage(Me.Handle.ToInt32(), 161, 2, IntPtr.Zero)
         End If
     End Sub
 
@@ -146,19 +141,17 @@ Friend Class HardwareConfigForm
             If (LCase(Microsoft.VisualBasic.Right(tmpHWConfigFile, 3))) = "hwx" Then
                 ' Records the path as the default configuration in the settings store; no
                 ' configuration file is written here.
-                SaveSetting((My.Application.Info.Title), "Settings", "CurrentHardwareConfigurationFile", tmpHWConfigFile)
+                SaveSetting(My.Application.Info.Title, "Settings", "CurrentHardwareConfigurationFile", tmpHWConfigFile)
                 ' Paths longer than 35 characters show as "..." plus the last 35 characters, so
                 ' the label holds at most 38. A 50-character path loses its first 15 characters.
                 If Len(tmpHWConfigFile) > 35 Then tmpHWConfigFile = "..." & Microsoft.VisualBasic.Right(tmpHWConfigFile, 35)
                 DefaultConfigFileLabel.Text = tmpHWConfigFile
             Else
-                Dim OldCap As String = "The file """ & My.Forms.MainForm._openFileDialog.FileName & """ is not a Hardware Configuration file."
-                Announcer.Report(OldCap)
+                Announcer.Report("The file """ & My.Forms.MainForm._openFileDialog.FileName & """ is not a Hardware Configuration file.")
                 MsgBox("You cannot save this file, please select a Hardware Configuration file ""*.hwx""")
             End If
         Catch myException As System.Exception
-            Dim OldCap As String = "MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm._openFileDialog.FileName & vbNewLine & myException.Message.ToString
-            Announcer.Report(OldCap)
+            Announcer.Report("MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm._openFileDialog.FileName & vbNewLine & myException.Message)
         End Try
     End Sub
 
@@ -175,13 +168,11 @@ Friend Class HardwareConfigForm
                 ' Writes the whole current hardware configuration to the chosen file.
                 ConfigStore.SaveHWConfig(My.Forms.MainForm._saveFileDialog.FileName)
             Else
-                Dim OldCap As String = "The file """ & My.Forms.MainForm._saveFileDialog.FileName & """ is not a Hardware Configuration file."
-                Announcer.Report(OldCap)
+                Announcer.Report("The file """ & My.Forms.MainForm._saveFileDialog.FileName & """ is not a Hardware Configuration file.")
                 MsgBox("You cannot save this file, please select a Hardware Configuration file ""*.hwx""")
             End If
         Catch myException As System.Exception
-            Dim OldCap As String = "MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm._saveFileDialog.FileName & vbNewLine & myException.Message.ToString
-            Announcer.Report(OldCap)
+            Announcer.Report("MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm._saveFileDialog.FileName & vbNewLine & myException.Message)
         End Try
     End Sub
 
@@ -197,8 +188,7 @@ Friend Class HardwareConfigForm
                 ' Replaces the current hardware configuration with the file's contents.
                 ConfigStore.ResetHWConfig(My.Forms.MainForm._openFileDialog.FileName)
             Else
-                Dim OldCap As String = "The file """ & My.Forms.MainForm._openFileDialog.FileName & """ is not a Hardware Configuration file."
-                Announcer.Report(OldCap)
+                Announcer.Report("The file """ & My.Forms.MainForm._openFileDialog.FileName & """ is not a Hardware Configuration file.")
                 MsgBox("You cannot save this file, please select a Hardware Configuration file ""*.hwx""")
             End If
             ' These run after both branches, so a rejected file name still refreshes the text and
@@ -206,8 +196,7 @@ Friend Class HardwareConfigForm
             ConfigStore.RefreshPortTexts()
             ConfigStore.UpdateHardwareConfigurations()
         Catch myException As System.Exception
-            Dim OldCap As String = "MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm._openFileDialog.FileName & vbNewLine & myException.Message.ToString
-            Announcer.Report(OldCap)
+            Announcer.Report("MyDefaultHardwareConfigFile could not be saved as requested.(" & My.Forms.MainForm._openFileDialog.FileName & vbNewLine & myException.Message)
         End Try
     End Sub
 

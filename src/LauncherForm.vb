@@ -1,5 +1,3 @@
-Imports Microsoft.VisualBasic.Compatibility
-
 Partial Friend NotInheritable Class LauncherForm
     Inherits System.Windows.Forms.Form
     ''' <summary>
@@ -45,11 +43,6 @@ Partial Friend NotInheritable Class LauncherForm
         ' Integer division maps MouseButtons to the old button codes. Left (&H100000) gives 1,
         ' Right (&H200000) gives 2, Middle (&H400000) gives 4.
         Dim Button As Short = eventArgs.Button \ &H100000
-        ' Same scaling for modifier keys. Shift (&H10000) gives 1, Control (&H20000) gives 2, and
-        ' Shift+Control (&H30000) gives 3.
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = eventArgs.X
-        Dim Y As Single = eventArgs.Y
         If Button = 1 Then
             ' The form has no border, so a left press fakes a title-bar press. Capture is released
             ' first, then WM_NCLBUTTONDOWN (&HA1) is sent with HTCAPTION (2), and Windows starts a
@@ -89,8 +82,7 @@ Partial Friend NotInheritable Class LauncherForm
     End Sub
 
     Private Sub GoLabel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles GoLabel.Click
-        Dim Command As String = "CloseAppl"
-        Announcer.Announce(Command)
+        Announcer.Announce("CloseAppl")
         ' Resets the devices of the previously stored mode. It must run before SelectType is
         ' overwritten below. Mode 4 and values outside 0 to 4 reset nothing.
         Select Case AppSettings.SelectType
@@ -111,48 +103,41 @@ Partial Friend NotInheritable Class LauncherForm
         ' Screen key, stores the new mode and clears SwitchView. ModeOneRadio and ModeOneAltRadio
         ' both store mode 1.
         If ModeOneRadio.Checked = True Then
-            Command = "Show"
-            Announcer.Announce(Command)
+            Announcer.Announce("Show")
             SaveSetting(My.Application.Info.Title, "LastScreen", "Screen", "frmWPurchases")
             AppSettings.SelectType = 1
             AppSettings.SwitchView = False
         ElseIf ModeOneAltRadio.Checked = True Then
-            Command = "Show"
-            Announcer.Announce(Command)
+            Announcer.Announce("Show")
             SaveSetting(My.Application.Info.Title, "LastScreen", "Screen", "frmWPurchases")
             AppSettings.SelectType = 1
             AppSettings.SwitchView = False
         ElseIf ModeTwoRadio.Checked = True Then
-            Command = "Show"
-            Announcer.Announce(Command)
+            Announcer.Announce("Show")
             SaveSetting(My.Application.Info.Title, "LastScreen", "Screen", "frmWPurchases")
             AppSettings.SelectType = 2
             AppSettings.SwitchView = False
         ElseIf ModeThreeRadio.Checked = True Then
-            Command = "Show"
-            Announcer.Announce(Command)
+            Announcer.Announce("Show")
             SaveSetting(My.Application.Info.Title, "LastScreen", "Screen", "frmWContacts")
             AppSettings.SelectType = 3
             AppSettings.SwitchView = False
         ElseIf ModeZeroRadio.Checked = True Then
             ' Modes 0 and 4 close the channels before announcing.
             FtdiBridge.CloseChannels()
-            Command = "Show"
-            Announcer.Announce(Command)
+            Announcer.Announce("Show")
             SaveSetting(My.Application.Info.Title, "LastScreen", "Screen", "frmWArticle")
             AppSettings.SelectType = 0
             AppSettings.SwitchView = False
         ElseIf ModeFourRadio.Checked = True Then
             FtdiBridge.CloseChannels()
-            Command = "Show"
-            Announcer.Announce(Command)
+            Announcer.Announce("Show")
             SaveSetting(My.Application.Info.Title, "LastScreen", "Screen", "frmWQuotes")
             AppSettings.SelectType = 4
             AppSettings.SwitchView = False
         Else
             FtdiBridge.CloseChannels()
-            Command = "CloseAppl"
-            Announcer.Announce(Command)
+            Announcer.Announce("CloseAppl")
             SaveSetting(My.Application.Info.Title, "LastScreen", "Screen", "frmWArticle")
             AppSettings.SelectType = 0
             AppSettings.SwitchView = False
@@ -165,11 +150,6 @@ Partial Friend NotInheritable Class LauncherForm
 
     Private Sub HeaderLabel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles HeaderLabel.MouseDown
         Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        ' Converts pixels to twips. At 96 DPI there are 15 twips per pixel, so X = 10 px gives
-        ' 150.
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If Button = 1 Then
             NativeMethods.ReleaseCapture()
             'UPGRADE_WARNING: SendMessage has a new behavior.
@@ -180,10 +160,8 @@ Partial Friend NotInheritable Class LauncherForm
     Private Sub QuickGuideLabel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles QuickGuideLabel.Click
         ' Announces the guide twice: first as a "Show" command with its full path, then as the
         ' bare path with argument 1.
-        Dim Command As String = "Show " + My.Application.Info.DirectoryPath + "\QuickGuide.pdf"
-        Announcer.Announce(Command)
-        Command = My.Application.Info.DirectoryPath + "\QuickGuide.pdf"
-        Announcer.Announce(Command, 1)
+        Announcer.Announce("Show " + My.Application.Info.DirectoryPath + "\QuickGuide.pdf")
+        Announcer.Announce(My.Application.Info.DirectoryPath + "\QuickGuide.pdf", 1)
     End Sub
 
     Private Sub ModeOneRadio_CheckedChanged(eventSender As Object, eventArgs As EventArgs) Handles ModeOneRadio.CheckedChanged
@@ -197,10 +175,6 @@ Partial Friend NotInheritable Class LauncherForm
         End If
     End Sub
     Private Sub ModeOneRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeOneRadio.MouseDown
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         ' After any check change, a press only selects the radio; the preview follows through
         ' CheckedChanged.
         If SelectAlreadyChecked Then Exit Sub
@@ -216,10 +190,6 @@ Partial Friend NotInheritable Class LauncherForm
         End If
     End Sub
     Private Sub ModeOneAltRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeOneAltRadio.MouseDown
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If SelectAlreadyChecked Then Exit Sub
 
         PreviewPicture.Image = My.Forms.ProductSelectionForm.BasicImage.Image
@@ -233,10 +203,6 @@ Partial Friend NotInheritable Class LauncherForm
         End If
     End Sub
     Private Sub ModeTwoRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeTwoRadio.MouseDown
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If SelectAlreadyChecked Then Exit Sub
 
         PreviewPicture.Image = My.Forms.ProductSelectionForm.DmxProImage.Image
@@ -250,10 +216,6 @@ Partial Friend NotInheritable Class LauncherForm
         End If
     End Sub
     Private Sub ModeThreeRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeThreeRadio.MouseDown
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If SelectAlreadyChecked Then Exit Sub
 
         PreviewPicture.Image = My.Forms.ProductSelectionForm.DmxAllImage.Image
@@ -267,10 +229,6 @@ Partial Friend NotInheritable Class LauncherForm
         End If
     End Sub
     Private Sub ModeZeroRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeZeroRadio.MouseDown
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If SelectAlreadyChecked Then Exit Sub
 
         PreviewPicture.Image = My.Forms.ProductSelectionForm.DemoPreview.Image
@@ -284,10 +242,6 @@ Partial Friend NotInheritable Class LauncherForm
         End If
     End Sub
     Private Sub ModeFourRadio_MouseDown(eventSender As Object, eventArgs As System.Windows.Forms.MouseEventArgs) Handles ModeFourRadio.MouseDown
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         If SelectAlreadyChecked Then Exit Sub
 
         PreviewPicture.Image = My.Forms.ProductSelectionForm.DemoImage.Image
@@ -295,9 +249,6 @@ Partial Friend NotInheritable Class LauncherForm
     End Sub
     Private Sub PreviewPanel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles PreviewPanel.MouseDown
         Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         ' The left panel acts as a drag handle, using the same left-button move as the form.
         If Button = 1 Then
             NativeMethods.ReleaseCapture()

@@ -34,10 +34,6 @@ Friend NotInheritable Class PowerScheduleForm
     Private Sub PowerHeaderLabel_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles PowerHeaderLabel.MouseDown
         ' Left is &H100000 in MouseButtons, so a left press gives 1 and a right press gives 2.
         Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
-
         If Button = 1 Then
             ' The label holds mouse capture after MouseDown. Capture is released first so the
             ' caption-click message can start the system's window drag, standing in for the
@@ -51,26 +47,20 @@ Friend NotInheritable Class PowerScheduleForm
     ''' first, then the registry value is written as "1" or "0", then the status message is shown.
     ''' </summary>
     Private Sub OffOnSuspendCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnSuspendCheck.CheckStateChanged
-        Dim CLSE As String
-
         If Me.initializing = True Then Exit Sub
 
         If OffOnSuspendCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonSuspend = True
             SaveSetting(My.Application.Info.Title, "Settings", "chkOFFonSuspend", "1")
-            CLSE = "OFF on Suspend (ON)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Suspend (ON)")
         Else
             AppSettings.PWOFFonSuspend = False
             SaveSetting(My.Application.Info.Title, "Settings", "chkOFFonSuspend", "0")
-            CLSE = "OFF on Suspend (OFF)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Suspend (OFF)")
         End If
     End Sub
 
     Private Sub OffOnLogoffCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnLogoffCheck.CheckStateChanged
-        Dim CLSE As String
-
         If Me.initializing = True Then Exit Sub
         If OffOnLogoffCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonLogoff = True
@@ -78,52 +68,40 @@ Friend NotInheritable Class PowerScheduleForm
             ' "OFF on Logoff". Renaming a key changes where the value is stored.
             SaveSetting(My.Application.Info.Title, "Settings", "OFF on Logoff", "1")
 
-            CLSE = "OFF on Logoff (ON)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Logoff (ON)")
         Else
             AppSettings.PWOFFonLogoff = False
             SaveSetting(My.Application.Info.Title, "Settings", "OFF on Logoff", "0")
-            CLSE = "OFF on Logoff (OFF)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Logoff (OFF)")
         End If
     End Sub
     Private Sub OffOnExitCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnExitCheck.CheckStateChanged
-        Dim CLSE As String
-
         If Me.initializing = True Then Exit Sub
 
         If OffOnExitCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonExit = True
             SaveSetting(My.Application.Info.Title, "Settings", "OFF on Exit", "1")
-            CLSE = "OFF on Exit (ON)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Exit (ON)")
         Else
             AppSettings.PWOFFonExit = False
             SaveSetting(My.Application.Info.Title, "Settings", "OFF on Exit", "0")
-            CLSE = "OFF on Exit (OFF)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Exit (OFF)")
         End If
     End Sub
     Private Sub OffOnShutdownCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnShutdownCheck.CheckStateChanged
-        Dim CLSE As String
-
         If Me.initializing = True Then Exit Sub
 
         If OffOnShutdownCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonShutdown = True
             SaveSetting(My.Application.Info.Title, "Settings", "OFF on Shutdown, Hibernate or Standby", "1")
-            CLSE = "OFF on Shutdown, Hibernate, Standby (ON)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Shutdown, Hibernate, Standby (ON)")
         Else
             AppSettings.PWOFFonShutdown = False
             SaveSetting(My.Application.Info.Title, "Settings", "OFF on Shutdown, Hibernate or Standby", "0")
-            CLSE = "OFF on Shutdown, Hibernate, Standby (OFF)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Shutdown, Hibernate, Standby (OFF)")
         End If
     End Sub
     Private Sub AlwaysOnCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AlwaysOnCheck.CheckStateChanged
-        Dim CLSE As String
-
         If Me.initializing = True Then Exit Sub
 
         If AlwaysOnCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
@@ -138,8 +116,7 @@ Friend NotInheritable Class PowerScheduleForm
             Me.OffAfterCombo.Enabled = False
             SaveSetting(My.Application.Info.Title, "Settings", "Always ON", "1")
 
-            CLSE = "Always ON (ON)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("Always ON (ON)")
 
         Else
             AppSettings.PWAlwaysON = False
@@ -152,43 +129,34 @@ Friend NotInheritable Class PowerScheduleForm
 
 
             SaveSetting(My.Application.Info.Title, "Settings", "Always ON", "0")
-            CLSE = "Always ON (OFF)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("Always ON (OFF)")
         End If
     End Sub
     Private Sub OffOnSwitchUserCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnSwitchUserCheck.CheckStateChanged
-        Dim CLSE As String
-
         If Me.initializing = True Then Exit Sub
 
         If OffOnSwitchUserCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonSwitchUser = True
             SaveSetting(My.Application.Info.Title, "Settings", "OFF on Switch User", "1")
-            CLSE = "OFF on Switch User is ON"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Switch User is ON")
         Else
             AppSettings.PWOFFonSwitchUser = False
             SaveSetting(My.Application.Info.Title, "Settings", "OFF on Switch User", "0")
-            CLSE = "OFF on Switch User is OFF"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Switch User is OFF")
         End If
 
     End Sub
     Private Sub CloseUsbOnSwitchUserCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CloseUsbOnSwitchUserCheck.CheckStateChanged
-        Dim CLSE As String
-
         If Me.initializing = True Then Exit Sub
 
         If CloseUsbOnSwitchUserCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWCloseUSBonSwitchUser = True
             SaveSetting(My.Application.Info.Title, "Settings", "chkCloseUSBonSwitchUser", "1")
-            CLSE = "Close USB on Switch User (ON)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("Close USB on Switch User (ON)")
         Else
             AppSettings.PWCloseUSBonSwitchUser = False
             SaveSetting(My.Application.Info.Title, "Settings", "chkCloseUSBonSwitchUser", "0")
-            CLSE = "Close USB on Switch User (OFF)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("Close USB on Switch User (OFF)")
         End If
 
     End Sub
@@ -197,8 +165,6 @@ Friend NotInheritable Class PowerScheduleForm
     ''' PM" gives 23, "12:00 AM" gives 0 and "12:00 PM" gives 12.
     ''' </summary>
     Private Sub OnAfterCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OnAfterCombo.SelectedIndexChanged
-        Dim CLSE As String
-
         If Me.initializing = True Then Exit Sub
 
         AppSettings.ONafter = OnAfterCombo.Text
@@ -219,16 +185,13 @@ Friend NotInheritable Class PowerScheduleForm
             If AppSettings.LightsOnAfter = 12 Then AppSettings.LightsOnAfter = 0
         End If
         SaveSetting(My.Application.Info.Title, "Settings", "cmbLightsONafter", AppSettings.ONafter)
-        CLSE = "Lights ON After: " & AppSettings.ONafter
-        Announcer.DisplayStatusMessage(CLSE)
+        Announcer.DisplayStatusMessage("Lights ON After: " & AppSettings.ONafter)
 
         ' Runs after LightsOnAfter is stored, so the schedule sees the new hour.
         ScreenSampler.UpdateScheduleState()
 
     End Sub
     Private Sub OffAfterCombo_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffAfterCombo.SelectedIndexChanged
-        Dim CLSE As String
-
         If Me.initializing = True Then Exit Sub
 
         AppSettings.OFFafter = OffAfterCombo.Text
@@ -245,8 +208,7 @@ Friend NotInheritable Class PowerScheduleForm
             If AppSettings.LightsOffAfter = 12 Then AppSettings.LightsOffAfter = 0
         End If
         SaveSetting(My.Application.Info.Title, "Settings", "cmbLightsOFFafter", AppSettings.OFFafter)
-        CLSE = "Lights OFF After: " & AppSettings.OFFafter
-        Announcer.DisplayStatusMessage(CLSE)
+        Announcer.DisplayStatusMessage("Lights OFF After: " & AppSettings.OFFafter)
 
         ' Runs after LightsOffAfter is stored, so the schedule sees the new hour.
         ScreenSampler.UpdateScheduleState()
@@ -322,20 +284,16 @@ Friend NotInheritable Class PowerScheduleForm
     ''' a two-state box both events follow the same changes.
     ''' </summary>
     Private Sub OffOnScreensaverCheck_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OffOnScreensaverCheck.CheckedChanged
-        Dim CLSE As String
-
         If Me.initializing = True Then Exit Sub
 
         If OffOnScreensaverCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
             AppSettings.PWOFFonScreenSaver = True
             SaveSetting(My.Application.Info.Title, "Settings", "OFF on Screensaver On", "1")
-            CLSE = "OFF on Screensaver On (ON)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Screensaver On (ON)")
         Else
             AppSettings.PWOFFonScreenSaver = False
             SaveSetting(My.Application.Info.Title, "Settings", "OFF on Screensaver On", "0")
-            CLSE = "OFF on Screensaver On (OFF)"
-            Announcer.DisplayStatusMessage(CLSE)
+            Announcer.DisplayStatusMessage("OFF on Screensaver On (OFF)")
         End If
 
     End Sub

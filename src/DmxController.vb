@@ -1,6 +1,4 @@
 Option Strict Off
-Imports VB = Microsoft.VisualBasic
-Imports VBA = Microsoft.VisualBasic.Compatibility
 
 Module DmxController
 

@@ -1,4 +1,3 @@
-Imports VB = Microsoft.VisualBasic
 Imports VBA = Microsoft.VisualBasic.Compatibility.VB6
 
 Module DmxDriver

@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Partial Friend NotInheritable Class ProductSelectionForm
 #Region "Windows Form Designer generated code "
 	''' <summary>

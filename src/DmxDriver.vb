@@ -3,12 +3,12 @@ Imports VBA = Microsoft.VisualBasic.Compatibility.VB6
 Module DmxDriver
 
     Public Declare Function FTID_GetDeviceSerialNumber Lib "FTChipID.DLL" (ByVal DeviceIdentifier As Integer, ByVal strSerialNumber As String, ByVal dwLength As Integer) As Integer
-    Dim strFTDI As String
+    Dim monitorText As String
     Dim strBuffer As New VBA.FixedLengthString(256)
     Dim err_ic As Integer
     Dim success As Boolean
     Dim channelIndex As Integer
-    Dim cBytesReturned As Short
+    Dim interfaceChannels As Short
     Dim Fehler(10) As String
 
 
@@ -78,20 +78,20 @@ Module DmxDriver
         End If
 
 
-        success = Dmx4allGetComParameters(cBytesReturned, 0)
+        success = Dmx4allGetComParameters(interfaceChannels, 0)
         If (success = True) Then
             ' A count of &H100 is reported as no device, yet the serial is still read. Only a zero
             ' count or a failed call stops here.
-            If cBytesReturned = &H100 Then
+            If interfaceChannels = &H100 Then
                 Call Announcer.Report(Text)
                 Text = " > there seems to be no device attached!"
                 Call Announcer.Report(Text)
 
-            ElseIf cBytesReturned > 0 Then
+            ElseIf interfaceChannels > 0 Then
                 Call Announcer.Report(Text)             'Dmx4allGetComParameters OK
-                Text = " > D4 device is attached to USB             > set for (up to) " & cBytesReturned
+                Text = " > D4 device is attached to USB             > set for (up to) " & interfaceChannels
                 Call Announcer.Report(Text)
-            ElseIf cBytesReturned = 0 Then
+            ElseIf interfaceChannels = 0 Then
                 Text = " > no LPT nor USB device attached"
                 Call Announcer.Report(Text)
                 Call Dmx4allDllClose()
@@ -205,17 +205,17 @@ mwD4Ainiterr:
             End If
         End If
 
-        strFTDI = String.Empty
+        monitorText = String.Empty
         For channelIndex = 1 To AppSettings.ChannelCount
-            strFTDI = strFTDI & Announcer.FormatValue(AppSettings.DmxValues(channelIndex), 0) & StringTable.GetString(-178054007)
+            monitorText = monitorText & Announcer.FormatValue(AppSettings.DmxValues(channelIndex), 0) & StringTable.GetString(-178054007)
             ' An extra separator follows every third value. With 7 channels it comes after the 3rd
             ' and 6th.
             If channelIndex Mod 3 = 0 Then
-                strFTDI = strFTDI & StringTable.GetString(-178060770)
+                monitorText = monitorText & StringTable.GetString(-178060770)
             End If
         Next
 
-        MonitorForm.txt_Channels.Text = strFTDI
+        MonitorForm.txt_Channels.Text = monitorText
 
     End Sub
 

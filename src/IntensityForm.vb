@@ -185,7 +185,6 @@ Friend NotInheritable Class IntensityForm
         FireValue.Text = AppSettings.mixCountFire
         SmokeValue.Text = AppSettings.mixCountSmoke
         HeatValue.Text = AppSettings.mixCountHeat
-        ElectricityValue.Text = AppSettings.mixCountElectricity
 
         'Show height for tooltip
         HelpToolTip.SetToolTip(ColorBar1, ColorBar1.Height)
